@@ -1,0 +1,6 @@
+Namespace Scrabble
+Partial Public Class MainFrm
+    Inherits System.Windows.Forms.Form
+
+End Class
+End Namespace

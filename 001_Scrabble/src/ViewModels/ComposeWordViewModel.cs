@@ -1,0 +1,6 @@
+using Caliburn.Micro;
+using Microsoft;
+using Scrabble.Model;
+
+namespace Scrabble.ViewModels {
+}
