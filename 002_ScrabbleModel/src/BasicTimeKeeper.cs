@@ -1,5 +1,4 @@
 using System;
-using System.Diagnostics.Contracts;
 using System.Linq;
 
 namespace Scrabble.Model
@@ -17,7 +16,7 @@ namespace Scrabble.Model
 
         public BasicTimeKeeper (IGame game, DateTime timeStarted)
         {
-            Contract.Requires<ArgumentNullException>(game != null);
+            if (game == null) throw new ArgumentNullException(nameof(game));
             _game = game;
             _timeStarted = timeStarted;
         }

@@ -1,5 +1,4 @@
 using System;
-using System.Diagnostics.Contracts;
 
 
 namespace Scrabble.Model {
@@ -28,11 +27,11 @@ namespace Scrabble.Model {
         public TileInPlay(Tile tile, BoardLocation location) {
             // The contracts run before any assignment, so a rejected argument never leaves a
             // half-built tile.
-            Contract.Requires<ArgumentNullException>(null != tile);
-            Contract.Requires<ArgumentNullException>(null != location);
+            if (null == tile) throw new ArgumentNullException(nameof(tile));
+            if (null == location) throw new ArgumentNullException(nameof(location));
             // Only locations on the board are accepted, so Location is always within bounds once
             // construction succeeds.
-            Contract.Requires<ArgumentOutOfRangeException>(location.IsWithinBounds);
+            if (!location.IsWithinBounds) throw new ArgumentOutOfRangeException(nameof(location));
             Tile = tile;
             Location = location;
         }

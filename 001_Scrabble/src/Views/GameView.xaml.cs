@@ -16,6 +16,7 @@ namespace Scrabble.Views
         /// </summary>
         public GameView()
         {
+            InitializeComponent();
         }
     }
 }

@@ -15,6 +15,7 @@ namespace Scrabble.Views
         /// </summary>
         public LexiconView()
         {
+            InitializeComponent();
         }
     }
 }

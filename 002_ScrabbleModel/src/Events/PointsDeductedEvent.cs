@@ -2,7 +2,6 @@ using System.Collections.Generic;
 using System.Diagnostics.Contracts;
 using System.Linq;
 using Scrabble.Model.Properties;
-using Scrabble.Model.Utilities;
 
 
 namespace Scrabble.Model.Events {

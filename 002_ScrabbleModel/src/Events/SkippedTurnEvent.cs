@@ -14,7 +14,7 @@ namespace Scrabble.Model.Events
     {
         /// <summary>Constructs a new instance of the <c>SkippedTurnEvent</c> class.</summary>
         /// <param name="player">The player who skipped the turn.</param>
-        public SkippedTurnEvent(IPlayer player) : base (player) { Description = Resources.Description_Pass; }
+        public SkippedTurnEvent(IPlayer player) : base (player, 0, null) { Description = Resources.Description_Pass; }
 
         /// <summary>For internal use only.</summary>
         /// <value>A string encoding the type of action recorded.</value>

@@ -1,0 +1,7 @@
+namespace Scrabble.Model
+{
+    /// <summary>The board on which the tiles are placed.</summary>
+    public class Board
+    {
+    }
+}
