@@ -32,45 +32,45 @@ Partial Module MainMod
             ' below they name the saved tiles instead, so swapping the two blocks would put the
             ' wrong tiles back.
             Case 0
-                ' InStr returns 0 only when the tag is not found in Init.SinglePlayerLetters, so
-                ' tiles listed there never go back into the bag. CStr of a Nothing tag gives "",
-                ' and InStr reports an empty search string as found whenever SinglePlayerLetters
-                ' is not empty, so empty slots are then skipped as well.
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player1_letter1.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player1_letter1.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player1_letter2.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player1_letter2.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player1_letter3.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player1_letter3.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player1_letter4.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player1_letter4.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player1_letter5.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player1_letter5.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player1_letter6.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player1_letter6.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player1_letter7.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player1_letter7.Tag))
+                ' InStr returns 0 only when the tag is not found in Init.Player1Letters, the rack
+                ' saved when the turn began, so tiles listed there never go back into the bag. CStr
+                ' of a Nothing tag gives "", and InStr reports an empty search string as found
+                ' whenever Player1Letters is not empty, so empty slots are then skipped as well.
+                If InStr(Init.Player1Letters, CStr(MainFrm.pb_player1_letter1.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player1_letter1.Tag))
+                If InStr(Init.Player1Letters, CStr(MainFrm.pb_player1_letter2.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player1_letter2.Tag))
+                If InStr(Init.Player1Letters, CStr(MainFrm.pb_player1_letter3.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player1_letter3.Tag))
+                If InStr(Init.Player1Letters, CStr(MainFrm.pb_player1_letter4.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player1_letter4.Tag))
+                If InStr(Init.Player1Letters, CStr(MainFrm.pb_player1_letter5.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player1_letter5.Tag))
+                If InStr(Init.Player1Letters, CStr(MainFrm.pb_player1_letter6.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player1_letter6.Tag))
+                If InStr(Init.Player1Letters, CStr(MainFrm.pb_player1_letter7.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player1_letter7.Tag))
             ' Same put-back rule as for the first rack, applied to the second player's seven
             ' slots.
             Case 1
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player2_letter1.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player2_letter1.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player2_letter2.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player2_letter2.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player2_letter3.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player2_letter3.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player2_letter4.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player2_letter4.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player2_letter5.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player2_letter5.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player2_letter6.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player2_letter6.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player2_letter7.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player2_letter7.Tag))
+                If InStr(Init.Player2Letters, CStr(MainFrm.pb_player2_letter1.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player2_letter1.Tag))
+                If InStr(Init.Player2Letters, CStr(MainFrm.pb_player2_letter2.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player2_letter2.Tag))
+                If InStr(Init.Player2Letters, CStr(MainFrm.pb_player2_letter3.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player2_letter3.Tag))
+                If InStr(Init.Player2Letters, CStr(MainFrm.pb_player2_letter4.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player2_letter4.Tag))
+                If InStr(Init.Player2Letters, CStr(MainFrm.pb_player2_letter5.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player2_letter5.Tag))
+                If InStr(Init.Player2Letters, CStr(MainFrm.pb_player2_letter6.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player2_letter6.Tag))
+                If InStr(Init.Player2Letters, CStr(MainFrm.pb_player2_letter7.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player2_letter7.Tag))
             ' Same put-back rule, applied to the third player's seven slots.
             Case 2
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player3_letter1.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player3_letter1.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player3_letter2.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player3_letter2.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player3_letter3.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player3_letter3.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player3_letter4.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player3_letter4.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player3_letter5.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player3_letter5.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player3_letter6.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player3_letter6.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player3_letter7.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player3_letter7.Tag))
+                If InStr(Init.Player3Letters, CStr(MainFrm.pb_player3_letter1.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player3_letter1.Tag))
+                If InStr(Init.Player3Letters, CStr(MainFrm.pb_player3_letter2.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player3_letter2.Tag))
+                If InStr(Init.Player3Letters, CStr(MainFrm.pb_player3_letter3.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player3_letter3.Tag))
+                If InStr(Init.Player3Letters, CStr(MainFrm.pb_player3_letter4.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player3_letter4.Tag))
+                If InStr(Init.Player3Letters, CStr(MainFrm.pb_player3_letter5.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player3_letter5.Tag))
+                If InStr(Init.Player3Letters, CStr(MainFrm.pb_player3_letter6.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player3_letter6.Tag))
+                If InStr(Init.Player3Letters, CStr(MainFrm.pb_player3_letter7.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player3_letter7.Tag))
             ' Same put-back rule, applied to the fourth player's seven slots.
             Case 3
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player4_letter1.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player4_letter1.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player4_letter2.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player4_letter2.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player4_letter3.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player4_letter3.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player4_letter4.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player4_letter4.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player4_letter5.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player4_letter5.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player4_letter6.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player4_letter6.Tag))
-                If InStr(Init.SinglePlayerLetters, CStr(MainFrm.pb_player4_letter7.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player4_letter7.Tag))
+                If InStr(Init.Player4Letters, CStr(MainFrm.pb_player4_letter1.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player4_letter1.Tag))
+                If InStr(Init.Player4Letters, CStr(MainFrm.pb_player4_letter2.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player4_letter2.Tag))
+                If InStr(Init.Player4Letters, CStr(MainFrm.pb_player4_letter3.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player4_letter3.Tag))
+                If InStr(Init.Player4Letters, CStr(MainFrm.pb_player4_letter4.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player4_letter4.Tag))
+                If InStr(Init.Player4Letters, CStr(MainFrm.pb_player4_letter5.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player4_letter5.Tag))
+                If InStr(Init.Player4Letters, CStr(MainFrm.pb_player4_letter6.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player4_letter6.Tag))
+                If InStr(Init.Player4Letters, CStr(MainFrm.pb_player4_letter7.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player4_letter7.Tag))
         End Select
 
         '//------------------------

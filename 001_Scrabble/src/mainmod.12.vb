@@ -321,7 +321,7 @@ Partial Module MainMod
             MainFrm.pb_temp.Image = Bron.Image
             ' Parented to the form so the moving box can pass over every control on it.
             MainFrm.pb_temp.Parent = MainFrm
-            MainFrm.pb_temp.Location = New Point(Bron.Location.Y, Bron.Location.X)
+            MainFrm.pb_temp.Location = New Point(Bron.Location.X, Bron.Location.Y)
             ' DoEvents lets the form repaint (and handle input) while this loop blocks the UI
             ' thread.
             Application.DoEvents()
