@@ -2,6 +2,9 @@ Imports System.Reflection
 Imports System.Threading
 Imports Scrabble
 
+' The tests share the one game window, so they run one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Starts the game once, as the program starts: its own Sub Main (Application.Run on the default
 ''' MainFrm) on an STA thread. Test code then runs on that thread, where the modules' MainFrm is
@@ -27,6 +30,12 @@ Public Module AppHost
                 ui.IsBackground = True
                 ui.Start()
                 loaded.Wait()
+                ' The game's loop ends before the process does: Mono otherwise aborts the thread
+                ' mid-paint, which can leave the exit hanging in GDI+.
+                AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
+                                                                   shown.BeginInvoke(New MethodInvoker(AddressOf Application.ExitThread))
+                                                                   ui.Join(5000)
+                                                               End Sub
             End If
             Return shown
         End SyncLock
@@ -36,4 +45,27 @@ Public Module AppHost
     Public Sub OnUi(code As Action)
         Game().Invoke(code)
     End Sub
+
+    ''' <summary>
+    ''' Runs the test's code on the game's thread, closing each modal dialog (a message box) the
+    ''' game opens meanwhile, and returns their texts: a dialog then fails the test, not hangs it.
+    ''' </summary>
+    Public Function OnUiDialogs(code As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim closer As New Timer(Sub() Game().BeginInvoke(
+            Sub()
+                For Each f In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Modal).ToList()
+                    texts.Add(f.Text & ": " & CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(f)))
+                    f.Close()
+                Next
+            End Sub), Nothing, 1000, 1000)
+        Try
+            OnUi(code)
+        Catch ex As Exception When texts.Count > 0
+            Throw New Exception("The game showed: " & String.Join(" | ", texts), ex)
+        Finally
+            closer.Dispose()
+        End Try
+        Return texts
+    End Function
 End Module
