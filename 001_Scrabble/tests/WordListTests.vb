@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports Scrabble
 
 ''' <summary>
@@ -27,12 +26,12 @@ Public Class WordListTests
                 Dim frm = Game()
                 Dim restore = Keep(frm)
                 Try
-                    ' As ChoosePlayers' OK button fills it: a human player 1 and a computer player 2.
-                    PlayerSequence = {New PlayerRecord With {.Index = 1, .Player = "Player 1", .Name = "Player 1", .myTypeOfPlayer = HumanOpponent},
-                                      New PlayerRecord With {.Index = 2, .Player = "Player 2", .Name = "Computer", .myTypeOfPlayer = ComputerOpponent}}
-                    SetupNewGame()
-                    ' The draw decides who starts; a human start passes the empty board on.
-                    If frm.pb_H08.Tag = "" Then DoPass()
+                    ' A game of two, whose second player becomes the computer with a rack that
+                    ' makes words (A, T, E, A, I, I, N), and whose turn comes after the first's pass.
+                    If NewGame() = 1 Then Press(Box(frm, 1, "pass"))
+                    Deal(frm, RackOf(frm, 1), 12, 44, 11, 14, 21, 22, 41)
+                    PlayerSequence(1).myTypeOfPlayer = ComputerOpponent
+                    Press(Box(frm, 0, "pass"))
 
                     Dim word = WordsOnBoard.Single().Woord
                     Assert.Contains(LCase(word), English)
@@ -73,43 +72,4 @@ Public Class WordListTests
             End Sub)
         Assert.Empty(dialogs)
     End Sub
-
-    ''' <summary>Drops a letter on a slot of the word finder, as its drag and drop does.</summary>
-    Private Shared Sub Drop(source As PictureBox, slot As PictureBox)
-        LetterBeingDragged = Letters(CInt(source.Tag)).Letter
-        GetType(Control).GetMethod("OnDragDrop", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(slot, {New DragEventArgs(New DataObject(source), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)})
-    End Sub
-
-    ''' <summary>
-    ''' Returns what puts the shared window back as the other tests expect it: every picture box,
-    ''' label, the status text, and an idle game with the letters and players of the start.
-    ''' </summary>
-    Private Shared Function Keep(frm As MainFrm) As Action
-        Dim all = Descendants(frm).ToList()
-        Dim boxes = all.OfType(Of PictureBox)().Select(Function(p) (p, p.Image, p.Tag, p.AllowDrop, p.Enabled)).ToList()
-        Dim labels = all.OfType(Of Label)().Select(Function(l) (l, l.Text, l.Visible, l.BackColor)).ToList()
-        Dim status = frm.lbl_status.Items("status").Text
-        Return Sub()
-                   For Each b In boxes
-                       b.p.Image = b.Image : b.p.Tag = b.Tag : b.p.AllowDrop = b.AllowDrop : b.p.Enabled = b.Enabled
-                   Next
-                   For Each l In labels
-                       l.l.Text = l.Text : l.l.Visible = l.Visible : l.l.BackColor = l.BackColor
-                   Next
-                   frm.lbl_status.Items("status").Text = status
-                   frm.lst_log.Items.Clear()
-                   GameStage = "Idle"
-                   InitPlayers()
-                   InitLetters()
-               End Sub
-    End Function
-
-    Private Shared Iterator Function Descendants(parent As Control) As IEnumerable(Of Control)
-        For Each c As Control In parent.Controls
-            Yield c
-            For Each d In Descendants(c)
-                Yield d
-            Next
-        Next
-    End Function
 End Class

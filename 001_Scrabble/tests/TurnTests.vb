@@ -1,0 +1,140 @@
+Imports Scrabble
+
+''' <summary>
+''' A human player's turn in a game of two humans, through the board's, racks' and buttons' own
+''' handlers: play a word, swap tiles, pass, and undo a play.
+''' </summary>
+Public Class TurnTests
+
+    <Fact>
+    Public Sub WordNotInTheListIsRefusedAndAWordOfItIsScoredWithThePremiumSquares()
+        Dim dialogs = OnUiDialogs(
+            Sub()
+                Dim frm = Game()
+                Dim restore = Keep(frm)
+                Try
+                    Dim p = NewGame()
+                    Dim rack = RackOf(frm, p)
+                    Deal(frm, rack, 21, 97) ' I and Q
+                    Drop(rack(0), frm.pb_H08)
+                    Drop(rack(1), frm.pb_H09)
+                    Press(Box(frm, p, "play"))
+                    ' IQ is refused: the tiles stay where they lie, unscored, and the turn stays.
+                    Assert.Equal({"21", "97"}, {frm.pb_H08.Tag, frm.pb_H09.Tag})
+                    Assert.Equal("0000", Box(frm, p, "score").Text)
+                    Assert.Equal(p, CurrentPlayer)
+
+                    Drop(frm.pb_H09, frm.pb_H07)
+                    Press(Box(frm, p, "play"))
+                    ' QI, the I on the centre's double word square: (10 + 1) x 2.
+                    Assert.Equal("022", Box(frm, p, "score").Text)
+                    Assert.Equal(22, PlayerSequence(p).Score)
+                    Assert.Equal("QI", WordsOnBoard.Last().Woord)
+                    Assert.False(frm.pb_H07.AllowDrop Or frm.pb_H08.AllowDrop)
+                    Assert.All(rack, Sub(s) Assert.NotEqual("", s.Tag))
+                    Assert.Equal(1 - p, CurrentPlayer)
+                Finally
+                    restore()
+                End Try
+            End Sub)
+        Assert.Equal({"Scrabble says:: IQ not found in the dictionary."}, dialogs)
+    End Sub
+
+    <Fact>
+    Public Sub SwappedTilesGoBackToTheBagTheRackIsRefilledAndTheTurnPasses()
+        Dim dialogs = OnUiDialogs(
+            Sub()
+                Dim frm = Game()
+                Dim restore = Keep(frm)
+                Try
+                    Dim p = NewGame()
+                    Dim rack = RackOf(frm, p)
+                    Dim swapped = Tags(rack).Take(2).ToList()
+                    Dim inBag = Count_Parked_Letters()
+                    Drop(rack(0), frm.pb_swap1)
+                    Drop(rack(1), frm.pb_swap2)
+                    Press(Box(frm, p, "swap"))
+
+                    Assert.Equal({"", ""}, {frm.pb_swap1.Tag, frm.pb_swap2.Tag})
+                    Assert.All(rack, Sub(s) Assert.NotEqual("", s.Tag))
+                    Assert.Equal(inBag, Count_Parked_Letters())
+                    ' Each tile goes back once its replacement is drawn, so the first one may be
+                    ' drawn again for the second slot; the last one is in the bag.
+                    Assert.All(swapped, Sub(t) Assert.True(Bag.Any(Function(b) b.Inx = CInt(t)) Xor Tags(rack).Contains(t)))
+                    Assert.Contains(Bag, Function(b) b.Inx = CInt(swapped(1)))
+                    Assert.Equal(1 - p, CurrentPlayer)
+                Finally
+                    restore()
+                End Try
+            End Sub)
+        Assert.Empty(dialogs)
+    End Sub
+
+    <Fact>
+    Public Sub PassGivesTheTurnToTheNextPlayerUnscoredAndASecondPassInARowAsksToEndTheGame()
+        Dim dialogs = OnUiDialogs(
+            Sub()
+                Dim frm = Game()
+                Dim restore = Keep(frm)
+                Try
+                    Dim p = NewGame()
+                    Dim rack = Tags(RackOf(frm, p))
+                    Press(Box(frm, p, "pass"))
+                    Assert.Equal(1 - p, CurrentPlayer)
+                    Assert.Equal(rack, Tags(RackOf(frm, p)))
+                    Assert.Equal({"0000", "0000"}, {Box(frm, 0, "score").Text, Box(frm, 1, "score").Text})
+                    Assert.Equal({"disabled", "enabled"}, {Box(frm, p, "pass").Tag, Box(frm, 1 - p, "pass").Tag})
+
+                    ' Not answering yes keeps the game, and the turn with the player.
+                    Press(Box(frm, 1 - p, "pass"))
+                    Press(Box(frm, p, "pass"))
+                    Assert.Equal(p, CurrentPlayer)
+                    Assert.Equal("Running", GameStage)
+                Finally
+                    restore()
+                End Try
+            End Sub)
+        Assert.Contains("Passed for a second time in a row", Assert.Single(dialogs))
+    End Sub
+
+    <Fact>
+    Public Sub UndoOfAPlayPutsTheWordBackOnTheRackAndOnlyTheTilesDrawnSinceInTheBag()
+        Dim dialogs = OnUiDialogs(
+            Sub()
+                Dim frm = Game()
+                Dim restore = Keep(frm)
+                Try
+                    ' The undone turn is not the game's first, so its rack was saved when the turn
+                    ' passed. Undo finds a saved tile by its number in a text, where 1 is also
+                    ' found in 41, so tiles 1, 2 and 4 stay out of the bag.
+                    Dim first = NewGame()
+                    Dim p = 1 - first
+                    Deal(frm, RackOf(frm, first), 1, 2, 4)
+                    Dim rack = RackOf(frm, p)
+                    Deal(frm, rack, 12, 44, 11, 14, 21, 22, 41) ' A, T, E, A, I, I, N
+                    Press(Box(frm, first, "pass"))
+                    Dim before = Tags(rack)
+                    Dim inBag = Count_Parked_Letters()
+
+                    Drop(rack(0), frm.pb_H08)
+                    Drop(rack(1), frm.pb_H09)
+                    Press(Box(frm, p, "play"))
+                    Assert.Equal("004", Box(frm, p, "score").Text)
+                    Dim drawn = Tags(rack).Except(before).ToList()
+                    Assert.Equal(2, drawn.Count)
+
+                    Press(frm.pb_undo)
+                    Assert.Equal(before, Tags(rack))
+                    Assert.All(before, Sub(t) Assert.False(Letters(CInt(t)).InBag))
+                    Assert.All(drawn, Sub(t) Assert.True(Letters(CInt(t)).InBag))
+                    Assert.Equal(inBag, Count_Parked_Letters())
+                    Assert.Equal({"", ""}, {frm.pb_H08.Tag, frm.pb_H09.Tag})
+                    Assert.Equal("0000", Box(frm, p, "score").Text)
+                    Assert.Equal(p, CurrentPlayer)
+                Finally
+                    restore()
+                End Try
+            End Sub, DialogResult.OK)
+        Assert.StartsWith("Scrabble says:: This action will give the turn back", Assert.Single(dialogs))
+    End Sub
+End Class
