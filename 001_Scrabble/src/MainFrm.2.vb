@@ -183,6 +183,7 @@ Partial Public Class MainFrm
             If responseValue = 1 Or responseValue = 6 Then
                 My.Settings.HighScorePlayer = "none"
                 My.Settings.HighScoreValue = 0
+                My.Settings.Save()
 
                 txt_highscore.Visible = False
                 btn_erase_high_score.Visible = False

@@ -1,3 +1,4 @@
+Imports System.Configuration
 Imports System.Reflection
 Imports System.Threading
 Imports Scrabble
@@ -52,12 +53,17 @@ Public Module AppHost
     ''' Given an answer, each dialog is answered with it instead (OK to a confirmation).
     ''' </summary>
     Public Function OnUiDialogs(code As Action, Optional answer As DialogResult = DialogResult.None) As List(Of String)
+        Return OnUiDialogs(Of Form)(code, Sub(f) If answer = DialogResult.None Then f.Close() Else f.DialogResult = answer)
+    End Function
+
+    ''' <summary>Likewise, but each dialog of the game's form T is answered by the test through its own controls.</summary>
+    Public Function OnUiDialogs(Of T As Form)(code As Action, answer As Action(Of T)) As List(Of String)
         Dim texts As New List(Of String)
         Dim closer As New Timer(Sub() Game().BeginInvoke(
             Sub()
                 For Each f In Application.OpenForms.OfType(Of Form)().Where(Function(x) x.Modal).ToList()
                     texts.Add(f.Text & ": " & CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)?.GetValue(f)))
-                    If answer = DialogResult.None Then f.Close() Else f.DialogResult = answer
+                    If TypeOf f Is T Then answer(f) Else f.Close()
                 Next
             End Sub), Nothing, 1000, 1000)
         Try
@@ -86,12 +92,13 @@ Public Module AppHost
 
     ''' <summary>
     ''' Returns what puts the shared window back as the other tests expect it: every picture box,
-    ''' label, the status text, and an idle game with the letters and players of the start.
+    ''' label, text box and button, the status text, and an idle game with the letters and players
+    ''' of the start.
     ''' </summary>
     Public Function Keep(frm As MainFrm) As Action
         Dim all = Descendants(frm).ToList()
         Dim boxes = all.OfType(Of PictureBox)().Select(Function(p) (p, p.Image, p.Tag, p.AllowDrop, p.Enabled)).ToList()
-        Dim labels = all.OfType(Of Label)().Select(Function(l) (l, l.Text, l.Visible, l.BackColor)).ToList()
+        Dim labels = all.Where(Function(c) TypeOf c Is Label OrElse TypeOf c Is TextBox OrElse TypeOf c Is Button).Select(Function(l) (l, l.Text, l.Visible, l.BackColor)).ToList()
         Dim status = frm.lbl_status.Items("status").Text
         Return Sub()
                    For Each b In boxes
@@ -105,6 +112,21 @@ Public Module AppHost
                    GameStage = "Idle"
                    InitPlayers()
                    InitLetters()
+               End Sub
+    End Function
+
+    ''' <summary>
+    ''' Returns what puts My.Settings back, saved, for a test whose path saves them to the user's
+    ''' config: a developer's machine keeps its settings, and the other tests theirs.
+    ''' </summary>
+    Public Function KeepSettings() As Action
+        Dim s = Global.My.MySettings.Default
+        Dim values = s.Properties.Cast(Of SettingsProperty)().Select(Function(p) (p.Name, s(p.Name))).ToList()
+        Return Sub()
+                   For Each v In values
+                       s(v.Name) = v.Item2
+                   Next
+                   s.Save()
                End Sub
     End Function
 
