@@ -7,7 +7,7 @@ Imports Scrabble
 Public Class GameTests
 
     <Fact>
-    Public Sub StopDeclaresTheWinnerStoresTheNewHighScoreAndTheResetClearsIt()
+    Public Sub OnANewProfileStopAfterTheWordCheckWasSavedDeclaresTheWinnerSavesTheHighScoreKeepsTheLanguageAndTheResetClearsIt()
         Dim dialogs = OnUiDialogs(
             Sub()
                 Dim frm = Game()
@@ -15,7 +15,13 @@ Public Class GameTests
                 Dim settingsBack = KeepSettings()
                 Dim stored = Global.My.MySettings.Default
                 Try
-                    stored.HighScoreValue = "0" ' so that the game's 15 is a new high score on any machine
+                    ' A new profile: no user.config saved yet (Mono keeps it in the local data folder,
+                    ' in <company>/<program>_<evidence>_<hash>), every setting at its default.
+                    For Each saved In IO.Directory.GetFiles(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "user.config", IO.SearchOption.AllDirectories)
+                        If saved.Contains(IO.Path.GetFileName(Reflection.Assembly.GetEntryAssembly().Location) & "_") Then IO.File.Delete(saved)
+                    Next
+                    stored.Reload()
+                    frm.chk_words.Checked = False ' its handler saves the settings
                     Dim p = NewGame()
                     Dim rack = RackOf(frm, p)
                     Deal(frm, rack, 97, 21) ' Q and I
@@ -34,7 +40,7 @@ Public Class GameTests
                     Assert.Equal({"disabled", "disabled"}, {frm.pb_stop_game.Tag, Box(frm, 1 - p, "play").Tag})
                     Dim name = "Player " & (p + 1)
                     stored.Reload() ' read back from the saved config
-                    Assert.Equal({name, "15"}, {stored.HighScorePlayer, stored.HighScoreValue})
+                    Assert.Equal({name, "15", "English", "UK", "0"}, {stored.HighScorePlayer, stored.HighScoreValue, stored.Dictionary, stored.LetterVerdeling, CStr(stored.CheckWords)})
                     Assert.Equal("High score 15 (" & name & ")", frm.txt_highscore.Text)
                     Assert.True(frm.txt_highscore.Visible And frm.btn_erase_high_score.Visible)
 
@@ -43,6 +49,7 @@ Public Class GameTests
                     Assert.Equal({"none", "0"}, {stored.HighScorePlayer, stored.HighScoreValue})
                     Assert.False(frm.txt_highscore.Visible Or frm.btn_erase_high_score.Visible)
                 Finally
+                    frm.chk_words.Checked = True
                     settingsBack()
                     restore()
                     frm.HideCrown()
