@@ -224,7 +224,6 @@ Partial Module MainMod
                         'In single player game the moves of a previous player are deleted after each turn
                         'unless the player swaps or gives back a letter, the former moves would then be lost
                         'therefore we temporarily save the moves, just in case.
-                        ReDim SinglePlayerMoves(Player1Moves.Count - 1)
                         ' In a single-player game this same case runs after every turn, and the
                         ' line below clears Player1Moves. The finished move is kept here first so
                         ' that an undo can still find it.

@@ -50,8 +50,9 @@ Public Class TurnTests
                     Dim p = NewGame()
                     Dim rack = RackOf(frm, p)
                     Dim swapped = Tags(rack).Take(2).ToList()
+                    Deal(frm, rack, 44) ' T, for IT below the I after the swap
                     Dim inBag = Count_Parked_Letters()
-                    Drop(rack(0), frm.pb_swap1)
+                    Drop(rack(1), frm.pb_swap1)
                     Drop(rack(1), frm.pb_swap2)
                     Press(Box(frm, p, "swap"))
 
@@ -136,5 +137,55 @@ Public Class TurnTests
                 End Try
             End Sub, DialogResult.OK)
         Assert.StartsWith("Scrabble says:: This action will give the turn back", Assert.Single(dialogs))
+    End Sub
+
+    <Fact>
+    Public Sub OnePlayerPlaysSwapsPassesPlaysAgainAndUndoesTheLastPlayWithTheTurnKept()
+        Dim dialogs = OnUiDialogs(Of Form)(
+            Sub()
+                Dim frm = Game()
+                Dim restore = Keep(frm)
+                Try
+                    Press(frm.pb_new_game)
+                    Assert.Equal(1, PlayerSequence.Length)
+                    Dim rack = RackOf(frm, 0)
+                    Deal(frm, rack, 97, 21) ' Q and I
+                    Drop(rack(0), frm.pb_H07)
+                    Drop(rack(1), frm.pb_H08)
+                    Press(Box(frm, 0, "play"))
+                    Assert.Equal("022", Box(frm, 0, "score").Text)
+
+                    Deal(frm, rack, 44) ' T, for IT below the I after the swap
+                    Dim inBag = Count_Parked_Letters()
+                    Drop(rack(1), frm.pb_swap1)
+                    Press(Box(frm, 0, "swap"))
+                    Press(Box(frm, 0, "pass")) ' a lone player's pass button is off after a turn
+                    Assert.Equal(0, CurrentPlayer)
+                    Assert.All(rack, Sub(s) Assert.NotEqual("", s.Tag))
+                    Assert.Equal({inBag, "022"}, {Count_Parked_Letters(), Box(frm, 0, "score").Text})
+
+                    Dim before = Tags(rack)
+                    Drop(rack(0), frm.pb_I08)
+                    Press(Box(frm, 0, "play"))
+                    Assert.Equal("IT", WordsOnBoard.Last().Woord)
+                    Press(frm.pb_undo)
+                    Assert.Equal(before, Tags(rack))
+                    Assert.Equal({"", "97", "21"}, {frm.pb_I08.Tag, frm.pb_H07.Tag, frm.pb_H08.Tag})
+                    Assert.Equal({inBag, "022"}, {Count_Parked_Letters(), Box(frm, 0, "score").Text})
+                    Assert.Equal(0, CurrentPlayer)
+                Finally
+                    Global.My.MyProject.Forms.ChoosePlayers.chk_player1.Checked = False
+                    restore()
+                End Try
+            End Sub,
+            Sub(f)
+                Dim choose = TryCast(f, ChoosePlayers)
+                If choose Is Nothing Then f.DialogResult = DialogResult.OK : Return ' the undo's confirmation
+                choose.chk_player1.Checked = True
+                choose.cmb_player1.SelectedIndex = choose.cmb_player1.FindStringExact("Human Opponent")
+                choose.btn_ok.PerformClick()
+            End Sub)
+        Assert.Equal(2, dialogs.Count)
+        Assert.StartsWith("Scrabble says:: This action will give the turn back", dialogs(1))
     End Sub
 End Class
