@@ -32,45 +32,43 @@ Partial Module MainMod
             ' below they name the saved tiles instead, so swapping the two blocks would put the
             ' wrong tiles back.
             Case 0
-                ' InStr returns 0 only when the tag is not found in Init.Player1Letters, the rack
-                ' saved when the turn began, so tiles listed there never go back into the bag. CStr
-                ' of a Nothing tag gives "", and InStr reports an empty search string as found
-                ' whenever Player1Letters is not empty, so empty slots are then skipped as well.
-                If InStr(Init.Player1Letters, CStr(MainFrm.pb_player1_letter1.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player1_letter1.Tag))
-                If InStr(Init.Player1Letters, CStr(MainFrm.pb_player1_letter2.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player1_letter2.Tag))
-                If InStr(Init.Player1Letters, CStr(MainFrm.pb_player1_letter3.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player1_letter3.Tag))
-                If InStr(Init.Player1Letters, CStr(MainFrm.pb_player1_letter4.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player1_letter4.Tag))
-                If InStr(Init.Player1Letters, CStr(MainFrm.pb_player1_letter5.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player1_letter5.Tag))
-                If InStr(Init.Player1Letters, CStr(MainFrm.pb_player1_letter6.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player1_letter6.Tag))
-                If InStr(Init.Player1Letters, CStr(MainFrm.pb_player1_letter7.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player1_letter7.Tag))
+                ' Only a tile whose number is not in Init.Player1Letters, the rack saved when the
+                ' turn began, goes back into the bag; an empty slot is skipped.
+                If NotOnSavedRack(Init.Player1Letters, MainFrm.pb_player1_letter1.Tag) Then PutBackInBag(CStr(MainFrm.pb_player1_letter1.Tag))
+                If NotOnSavedRack(Init.Player1Letters, MainFrm.pb_player1_letter2.Tag) Then PutBackInBag(CStr(MainFrm.pb_player1_letter2.Tag))
+                If NotOnSavedRack(Init.Player1Letters, MainFrm.pb_player1_letter3.Tag) Then PutBackInBag(CStr(MainFrm.pb_player1_letter3.Tag))
+                If NotOnSavedRack(Init.Player1Letters, MainFrm.pb_player1_letter4.Tag) Then PutBackInBag(CStr(MainFrm.pb_player1_letter4.Tag))
+                If NotOnSavedRack(Init.Player1Letters, MainFrm.pb_player1_letter5.Tag) Then PutBackInBag(CStr(MainFrm.pb_player1_letter5.Tag))
+                If NotOnSavedRack(Init.Player1Letters, MainFrm.pb_player1_letter6.Tag) Then PutBackInBag(CStr(MainFrm.pb_player1_letter6.Tag))
+                If NotOnSavedRack(Init.Player1Letters, MainFrm.pb_player1_letter7.Tag) Then PutBackInBag(CStr(MainFrm.pb_player1_letter7.Tag))
             ' Same put-back rule as for the first rack, applied to the second player's seven
             ' slots.
             Case 1
-                If InStr(Init.Player2Letters, CStr(MainFrm.pb_player2_letter1.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player2_letter1.Tag))
-                If InStr(Init.Player2Letters, CStr(MainFrm.pb_player2_letter2.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player2_letter2.Tag))
-                If InStr(Init.Player2Letters, CStr(MainFrm.pb_player2_letter3.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player2_letter3.Tag))
-                If InStr(Init.Player2Letters, CStr(MainFrm.pb_player2_letter4.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player2_letter4.Tag))
-                If InStr(Init.Player2Letters, CStr(MainFrm.pb_player2_letter5.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player2_letter5.Tag))
-                If InStr(Init.Player2Letters, CStr(MainFrm.pb_player2_letter6.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player2_letter6.Tag))
-                If InStr(Init.Player2Letters, CStr(MainFrm.pb_player2_letter7.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player2_letter7.Tag))
+                If NotOnSavedRack(Init.Player2Letters, MainFrm.pb_player2_letter1.Tag) Then PutBackInBag(CStr(MainFrm.pb_player2_letter1.Tag))
+                If NotOnSavedRack(Init.Player2Letters, MainFrm.pb_player2_letter2.Tag) Then PutBackInBag(CStr(MainFrm.pb_player2_letter2.Tag))
+                If NotOnSavedRack(Init.Player2Letters, MainFrm.pb_player2_letter3.Tag) Then PutBackInBag(CStr(MainFrm.pb_player2_letter3.Tag))
+                If NotOnSavedRack(Init.Player2Letters, MainFrm.pb_player2_letter4.Tag) Then PutBackInBag(CStr(MainFrm.pb_player2_letter4.Tag))
+                If NotOnSavedRack(Init.Player2Letters, MainFrm.pb_player2_letter5.Tag) Then PutBackInBag(CStr(MainFrm.pb_player2_letter5.Tag))
+                If NotOnSavedRack(Init.Player2Letters, MainFrm.pb_player2_letter6.Tag) Then PutBackInBag(CStr(MainFrm.pb_player2_letter6.Tag))
+                If NotOnSavedRack(Init.Player2Letters, MainFrm.pb_player2_letter7.Tag) Then PutBackInBag(CStr(MainFrm.pb_player2_letter7.Tag))
             ' Same put-back rule, applied to the third player's seven slots.
             Case 2
-                If InStr(Init.Player3Letters, CStr(MainFrm.pb_player3_letter1.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player3_letter1.Tag))
-                If InStr(Init.Player3Letters, CStr(MainFrm.pb_player3_letter2.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player3_letter2.Tag))
-                If InStr(Init.Player3Letters, CStr(MainFrm.pb_player3_letter3.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player3_letter3.Tag))
-                If InStr(Init.Player3Letters, CStr(MainFrm.pb_player3_letter4.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player3_letter4.Tag))
-                If InStr(Init.Player3Letters, CStr(MainFrm.pb_player3_letter5.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player3_letter5.Tag))
-                If InStr(Init.Player3Letters, CStr(MainFrm.pb_player3_letter6.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player3_letter6.Tag))
-                If InStr(Init.Player3Letters, CStr(MainFrm.pb_player3_letter7.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player3_letter7.Tag))
+                If NotOnSavedRack(Init.Player3Letters, MainFrm.pb_player3_letter1.Tag) Then PutBackInBag(CStr(MainFrm.pb_player3_letter1.Tag))
+                If NotOnSavedRack(Init.Player3Letters, MainFrm.pb_player3_letter2.Tag) Then PutBackInBag(CStr(MainFrm.pb_player3_letter2.Tag))
+                If NotOnSavedRack(Init.Player3Letters, MainFrm.pb_player3_letter3.Tag) Then PutBackInBag(CStr(MainFrm.pb_player3_letter3.Tag))
+                If NotOnSavedRack(Init.Player3Letters, MainFrm.pb_player3_letter4.Tag) Then PutBackInBag(CStr(MainFrm.pb_player3_letter4.Tag))
+                If NotOnSavedRack(Init.Player3Letters, MainFrm.pb_player3_letter5.Tag) Then PutBackInBag(CStr(MainFrm.pb_player3_letter5.Tag))
+                If NotOnSavedRack(Init.Player3Letters, MainFrm.pb_player3_letter6.Tag) Then PutBackInBag(CStr(MainFrm.pb_player3_letter6.Tag))
+                If NotOnSavedRack(Init.Player3Letters, MainFrm.pb_player3_letter7.Tag) Then PutBackInBag(CStr(MainFrm.pb_player3_letter7.Tag))
             ' Same put-back rule, applied to the fourth player's seven slots.
             Case 3
-                If InStr(Init.Player4Letters, CStr(MainFrm.pb_player4_letter1.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player4_letter1.Tag))
-                If InStr(Init.Player4Letters, CStr(MainFrm.pb_player4_letter2.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player4_letter2.Tag))
-                If InStr(Init.Player4Letters, CStr(MainFrm.pb_player4_letter3.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player4_letter3.Tag))
-                If InStr(Init.Player4Letters, CStr(MainFrm.pb_player4_letter4.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player4_letter4.Tag))
-                If InStr(Init.Player4Letters, CStr(MainFrm.pb_player4_letter5.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player4_letter5.Tag))
-                If InStr(Init.Player4Letters, CStr(MainFrm.pb_player4_letter6.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player4_letter6.Tag))
-                If InStr(Init.Player4Letters, CStr(MainFrm.pb_player4_letter7.Tag)) = 0 Then PutBackInBag(CStr(MainFrm.pb_player4_letter7.Tag))
+                If NotOnSavedRack(Init.Player4Letters, MainFrm.pb_player4_letter1.Tag) Then PutBackInBag(CStr(MainFrm.pb_player4_letter1.Tag))
+                If NotOnSavedRack(Init.Player4Letters, MainFrm.pb_player4_letter2.Tag) Then PutBackInBag(CStr(MainFrm.pb_player4_letter2.Tag))
+                If NotOnSavedRack(Init.Player4Letters, MainFrm.pb_player4_letter3.Tag) Then PutBackInBag(CStr(MainFrm.pb_player4_letter3.Tag))
+                If NotOnSavedRack(Init.Player4Letters, MainFrm.pb_player4_letter4.Tag) Then PutBackInBag(CStr(MainFrm.pb_player4_letter4.Tag))
+                If NotOnSavedRack(Init.Player4Letters, MainFrm.pb_player4_letter5.Tag) Then PutBackInBag(CStr(MainFrm.pb_player4_letter5.Tag))
+                If NotOnSavedRack(Init.Player4Letters, MainFrm.pb_player4_letter6.Tag) Then PutBackInBag(CStr(MainFrm.pb_player4_letter6.Tag))
+                If NotOnSavedRack(Init.Player4Letters, MainFrm.pb_player4_letter7.Tag) Then PutBackInBag(CStr(MainFrm.pb_player4_letter7.Tag))
         End Select
 
         '//------------------------
@@ -113,11 +111,9 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        ' The control name is "pb_" plus the tile's letter, trimmed. A tile with
-                        ' letter "K" looks up "pb_K", while a blank's space gives "pb_ ", trimmed
-                        ' to "pb_". If the graphics form has no control of that name, the lookup
-                        ' yields Nothing and the next line throws NullReferenceException.
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        ' The picture is named as when the tile was drawn from the bag: "pb_K",
+                        ' "NLpb_K" with the Dutch letters, "pb_" for a blank.
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         ' Only the image is copied from the template control. The tile number
                         ' stays in the tag set above.
                         .pb_player1_letter1.Image = LetterPb.Image
@@ -133,7 +129,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player1_letter2.Image = LetterPb.Image
                     End If
 
@@ -145,7 +141,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player1_letter3.Image = LetterPb.Image
                     End If
 
@@ -157,7 +153,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player1_letter4.Image = LetterPb.Image
                     End If
 
@@ -169,7 +165,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player1_letter5.Image = LetterPb.Image
                     End If
 
@@ -181,7 +177,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player1_letter6.Image = LetterPb.Image
                     End If
 
@@ -193,7 +189,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player1_letter7.Image = LetterPb.Image
                     End If
                 End With
@@ -215,7 +211,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player2_letter1.Image = LetterPb.Image
                     End If
 
@@ -227,7 +223,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player2_letter2.Image = LetterPb.Image
                     End If
 
@@ -239,7 +235,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player2_letter3.Image = LetterPb.Image
                     End If
 
@@ -251,7 +247,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player2_letter4.Image = LetterPb.Image
                     End If
 
@@ -263,7 +259,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player2_letter5.Image = LetterPb.Image
                     End If
 
@@ -275,7 +271,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player2_letter6.Image = LetterPb.Image
                     End If
 
@@ -287,7 +283,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player2_letter7.Image = LetterPb.Image
                     End If
                 End With
@@ -309,7 +305,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player3_letter1.Image = LetterPb.Image
                     End If
 
@@ -321,7 +317,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player3_letter2.Image = LetterPb.Image
                     End If
 
@@ -333,7 +329,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player3_letter3.Image = LetterPb.Image
                     End If
 
@@ -345,7 +341,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player3_letter4.Image = LetterPb.Image
                     End If
 
@@ -357,7 +353,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player3_letter5.Image = LetterPb.Image
                     End If
 
@@ -369,7 +365,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player3_letter6.Image = LetterPb.Image
                     End If
 
@@ -381,7 +377,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player3_letter7.Image = LetterPb.Image
                     End If
                 End With
@@ -403,7 +399,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player4_letter1.Image = LetterPb.Image
                     End If
 
@@ -415,7 +411,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player4_letter2.Image = LetterPb.Image
                     End If
 
@@ -427,7 +423,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player4_letter3.Image = LetterPb.Image
                     End If
 
@@ -439,7 +435,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player4_letter4.Image = LetterPb.Image
                     End If
 
@@ -451,7 +447,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player4_letter5.Image = LetterPb.Image
                     End If
 
@@ -463,7 +459,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player4_letter6.Image = LetterPb.Image
                     End If
 
@@ -475,7 +471,7 @@ Partial Module MainMod
                         If LetterNo = Init.BlankTile1 Or LetterNo = Init.BlankTile2 Then
                             Init.Letters(LetterNo).Letter = " "
                         End If
-                        LetterPb = TryCast(graphics.Controls(Trim("pb_" & Init.Letters(LetterNo).Letter)), PictureBox)
+                        LetterPb = TryCast(graphics.Controls(LetterPictureName(LetterNo)), PictureBox)
                         .pb_player4_letter7.Image = LetterPb.Image
                     End If
                 End With
@@ -483,6 +479,14 @@ Partial Module MainMod
         End Select
 
     End Sub
+
+    ''' <summary>
+    ''' True when Tag, a rack slot's tile number, is none of the whole tile numbers in Saved, a rack
+    ''' saved as comma-separated tile numbers. An empty slot gives False.
+    ''' </summary>
+    Private Function NotOnSavedRack(Saved As String, Tag As Object) As Boolean
+        Return CStr(Tag) <> "" AndAlso Array.IndexOf(Saved.Split(CChar(",")), CStr(Tag)) = -1
+    End Function
 
 End Module
 End Namespace

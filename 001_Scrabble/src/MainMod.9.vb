@@ -106,14 +106,13 @@ Partial Module MainMod
     End Sub
 
     Public Sub PutBackInBag(ByVal Tag As String)
-        Dim InBagCount = Bag.Count + 1
+        Dim InBagCount = Count_Parked_Letters() + 1
         ' Tag is the tile's index into Letters as text. An empty or non-numeric tag makes CInt
         ' throw.
         Dim i As Integer = CInt(Tag)
         Letters(i).IsLocked = False
         Letters(i).InBag = True
-        ' The bag grows by one slot and the returned tile is appended. Bag must already exist,
-        ' because Bag.Count is read first.
+        ' The bag grows by one slot and the returned tile is appended.
         ReDim Preserve Bag(InBagCount - 1)
         Bag(InBagCount - 1).Inx = i
         Bag(InBagCount - 1).Letter = Letters(i).Letter

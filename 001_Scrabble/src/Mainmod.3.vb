@@ -442,16 +442,12 @@ Partial Module MainMod
         Return tobedrawn
     End Function
 
-    Sub RegisterLetterTakenFromBag(Inx As String, ByRef Destination As PictureBox)
-        ''verwerk letters in main functions
-        ''wordt gebruikt bij start van belletjes per speler , bij neerzetten letters op bord en bij wisselen en neerleggen letters
-
-
-
-        '' inx verwijst naar index in array Letters
-        ''letters is een ordered array, letters(4)= pictureboxvalue van de Inx waarde
+    ''' <summary>
+    ''' The name of the graphics control that pictures tile Inx on a rack, as drawn from the bag or
+    ''' as put back by an undo.
+    ''' </summary>
+    Function LetterPictureName(Inx As Integer) As String
         Dim BorderLetterList As String = ""
-        Dim PB As PictureBox
 
         ''''nederlandse border map test
         Dim selectedvariant As String = My.Settings.LetterVerdeling
@@ -464,9 +460,22 @@ Partial Module MainMod
         End Select
 
         ' The control name is the optional "NL" prefix plus "pb_" plus the trimmed letter. For
-        ' example, K under the NL setting gives "NLpb_K", otherwise "pb_K". If graphics has no
-        ' such control, PB is Nothing and reading PB.Image fails.
-        PB = TryCast(graphics.Controls(BorderLetterList & "pb_" & Trim(Letters(Inx).Letter)), PictureBox)
+        ' example, K under the NL setting gives "NLpb_K", otherwise "pb_K".
+        Return BorderLetterList & "pb_" & Trim(Letters(Inx).Letter)
+    End Function
+
+    Sub RegisterLetterTakenFromBag(Inx As String, ByRef Destination As PictureBox)
+        ''verwerk letters in main functions
+        ''wordt gebruikt bij start van belletjes per speler , bij neerzetten letters op bord en bij wisselen en neerleggen letters
+
+
+
+        '' inx verwijst naar index in array Letters
+        ''letters is een ordered array, letters(4)= pictureboxvalue van de Inx waarde
+        Dim PB As PictureBox
+
+        ' If graphics has no control of that name, PB is Nothing and reading PB.Image fails.
+        PB = TryCast(graphics.Controls(LetterPictureName(Inx)), PictureBox)
 
 
         ''action in bag

@@ -69,15 +69,14 @@ Partial Module MainMod
         Dim idx As Integer
 
         ' Tiles now on the rack that are missing from the saved list go back to the bag. This must
-        ' run before the Tags are overwritten below. An empty Tag makes InStr return 1, so empty
-        ' slots are never put back.
-        If InStr(SinglePlayerLetters, MainFrm.pb_player1_letter1.Tag) = 0 Then PutBackInBag(MainFrm.pb_player1_letter1.Tag)
-        If InStr(SinglePlayerLetters, MainFrm.pb_player1_letter2.Tag) = 0 Then PutBackInBag(MainFrm.pb_player1_letter2.Tag)
-        If InStr(SinglePlayerLetters, MainFrm.pb_player1_letter3.Tag) = 0 Then PutBackInBag(MainFrm.pb_player1_letter3.Tag)
-        If InStr(SinglePlayerLetters, MainFrm.pb_player1_letter4.Tag) = 0 Then PutBackInBag(MainFrm.pb_player1_letter4.Tag)
-        If InStr(SinglePlayerLetters, MainFrm.pb_player1_letter5.Tag) = 0 Then PutBackInBag(MainFrm.pb_player1_letter5.Tag)
-        If InStr(SinglePlayerLetters, MainFrm.pb_player1_letter6.Tag) = 0 Then PutBackInBag(MainFrm.pb_player1_letter6.Tag)
-        If InStr(SinglePlayerLetters, MainFrm.pb_player1_letter7.Tag) = 0 Then PutBackInBag(MainFrm.pb_player1_letter7.Tag)
+        ' run before the Tags are overwritten below. Empty slots are never put back.
+        If NotOnSavedRack(SinglePlayerLetters, MainFrm.pb_player1_letter1.Tag) Then PutBackInBag(MainFrm.pb_player1_letter1.Tag)
+        If NotOnSavedRack(SinglePlayerLetters, MainFrm.pb_player1_letter2.Tag) Then PutBackInBag(MainFrm.pb_player1_letter2.Tag)
+        If NotOnSavedRack(SinglePlayerLetters, MainFrm.pb_player1_letter3.Tag) Then PutBackInBag(MainFrm.pb_player1_letter3.Tag)
+        If NotOnSavedRack(SinglePlayerLetters, MainFrm.pb_player1_letter4.Tag) Then PutBackInBag(MainFrm.pb_player1_letter4.Tag)
+        If NotOnSavedRack(SinglePlayerLetters, MainFrm.pb_player1_letter5.Tag) Then PutBackInBag(MainFrm.pb_player1_letter5.Tag)
+        If NotOnSavedRack(SinglePlayerLetters, MainFrm.pb_player1_letter6.Tag) Then PutBackInBag(MainFrm.pb_player1_letter6.Tag)
+        If NotOnSavedRack(SinglePlayerLetters, MainFrm.pb_player1_letter7.Tag) Then PutBackInBag(MainFrm.pb_player1_letter7.Tag)
 
         ' Fewer than seven entries here makes woord(6) throw an index error.
         woord = SinglePlayerLetters.Split(CChar(","))
@@ -87,10 +86,10 @@ Partial Module MainMod
             MainFrm.pb_player1_letter1.Image = graphics.pb_focuskader2.Image
         Else
             idx = CInt(woord(0))
-            ' A blank tile loses its chosen letter, so the lookup becomes Trim("pb_ ") = "pb_" and
-            ' shows the blank image.
+            ' A blank tile loses its chosen letter, so the lookup becomes "pb_" and shows the blank
+            ' image.
             If idx = BlankTile1 Or idx = BlankTile2 Then Letters(idx).Letter = " "
-            pb = TryCast(graphics.Controls(Trim("pb_" & Letters(idx).Letter)), PictureBox)
+            pb = TryCast(graphics.Controls(LetterPictureName(idx)), PictureBox)
             MainFrm.pb_player1_letter1.Image = pb.Image
         End If
 
@@ -100,7 +99,7 @@ Partial Module MainMod
         Else
             idx = CInt(woord(1))
             If idx = BlankTile1 Or idx = BlankTile2 Then Letters(idx).Letter = " "
-            pb = TryCast(graphics.Controls(Trim("pb_" & Letters(idx).Letter)), PictureBox)
+            pb = TryCast(graphics.Controls(LetterPictureName(idx)), PictureBox)
             MainFrm.pb_player1_letter2.Image = pb.Image
         End If
 
@@ -110,7 +109,7 @@ Partial Module MainMod
         Else
             idx = CInt(woord(2))
             If idx = BlankTile1 Or idx = BlankTile2 Then Letters(idx).Letter = " "
-            pb = TryCast(graphics.Controls(Trim("pb_" & Letters(idx).Letter)), PictureBox)
+            pb = TryCast(graphics.Controls(LetterPictureName(idx)), PictureBox)
             MainFrm.pb_player1_letter3.Image = pb.Image
         End If
 
@@ -120,7 +119,7 @@ Partial Module MainMod
         Else
             idx = CInt(woord(3))
             If idx = BlankTile1 Or idx = BlankTile2 Then Letters(idx).Letter = " "
-            pb = TryCast(graphics.Controls(Trim("pb_" & Letters(idx).Letter)), PictureBox)
+            pb = TryCast(graphics.Controls(LetterPictureName(idx)), PictureBox)
             MainFrm.pb_player1_letter4.Image = pb.Image
         End If
 
@@ -130,7 +129,7 @@ Partial Module MainMod
         Else
             idx = CInt(woord(4))
             If idx = BlankTile1 Or idx = BlankTile2 Then Letters(idx).Letter = " "
-            pb = TryCast(graphics.Controls(Trim("pb_" & Letters(idx).Letter)), PictureBox)
+            pb = TryCast(graphics.Controls(LetterPictureName(idx)), PictureBox)
             MainFrm.pb_player1_letter5.Image = pb.Image
         End If
 
@@ -140,7 +139,7 @@ Partial Module MainMod
         Else
             idx = CInt(woord(5))
             If idx = BlankTile1 Or idx = BlankTile2 Then Letters(idx).Letter = " "
-            pb = TryCast(graphics.Controls(Trim("pb_" & Letters(idx).Letter)), PictureBox)
+            pb = TryCast(graphics.Controls(LetterPictureName(idx)), PictureBox)
             MainFrm.pb_player1_letter6.Image = pb.Image
         End If
 
@@ -152,7 +151,7 @@ Partial Module MainMod
         End If
         idx = CInt(woord(6))
         If idx = BlankTile1 Or idx = BlankTile2 Then Letters(idx).Letter = " "
-        pb = TryCast(graphics.Controls(Trim("pb_" & Letters(idx).Letter)), PictureBox)
+        pb = TryCast(graphics.Controls(LetterPictureName(idx)), PictureBox)
         MainFrm.pb_player1_letter7.Image = pb.Image
 
     End Sub

@@ -50,9 +50,8 @@ Public Class TurnTests
                     Dim p = NewGame()
                     Dim rack = RackOf(frm, p)
                     Dim swapped = Tags(rack).Take(2).ToList()
-                    Deal(frm, rack, 44) ' T, for IT below the I after the swap
                     Dim inBag = Count_Parked_Letters()
-                    Drop(rack(1), frm.pb_swap1)
+                    Drop(rack(0), frm.pb_swap1)
                     Drop(rack(1), frm.pb_swap2)
                     Press(Box(frm, p, "swap"))
 
@@ -99,28 +98,28 @@ Public Class TurnTests
     End Sub
 
     <Fact>
-    Public Sub UndoOfAPlayPutsTheWordBackOnTheRackAndOnlyTheTilesDrawnSinceInTheBag()
+    Public Sub UndoOfAPlayPutsTheWordBackOnTheRackAndEveryTileDrawnSinceInTheBag()
         Dim dialogs = OnUiDialogs(
             Sub()
                 Dim frm = Game()
                 Dim restore = Keep(frm)
                 Try
                     ' The undone turn is not the game's first, so its rack was saved when the turn
-                    ' passed. Undo finds a saved tile by its number in a text, where 1 is also
-                    ' found in 41, so tiles 1, 2 and 4 stay out of the bag.
+                    ' passed.
                     Dim first = NewGame()
                     Dim p = 1 - first
-                    Deal(frm, RackOf(frm, first), 1, 2, 4)
                     Dim rack = RackOf(frm, p)
-                    Deal(frm, rack, 12, 44, 11, 14, 21, 22, 41) ' A, T, E, A, I, I, N
+                    Deal(frm, rack, 12, 44, 10, 23, 45, 67, 89) ' A and T; kept tiles whose numbers hold every digit
                     Press(Box(frm, first, "pass"))
                     Dim before = Tags(rack)
-                    Dim inBag = Count_Parked_Letters()
 
                     Drop(rack(0), frm.pb_H08)
                     Drop(rack(1), frm.pb_H09)
                     Press(Box(frm, p, "play"))
                     Assert.Equal("004", Box(frm, p, "score").Text)
+                    ' A tile drawn is an E numbered 0 to 9, so its number is part of a kept tile's.
+                    ' At most seven of them are on the other rack and two were drawn: one is in the bag.
+                    Deal(frm, rack, Bag.First(Function(b) b.Inx < 10).Inx)
                     Dim drawn = Tags(rack).Except(before).ToList()
                     Assert.Equal(2, drawn.Count)
 
@@ -128,10 +127,80 @@ Public Class TurnTests
                     Assert.Equal(before, Tags(rack))
                     Assert.All(before, Sub(t) Assert.False(Letters(CInt(t)).InBag))
                     Assert.All(drawn, Sub(t) Assert.True(Letters(CInt(t)).InBag))
-                    Assert.Equal(inBag, Count_Parked_Letters())
+                    ' Every tile is on a rack or in the bag, once; the bag, its label and the tiles agree.
+                    Dim bagged = Bag.Select(Function(b) b.Inx).OrderBy(Function(i) i).ToList()
+                    Assert.Equal(Enumerable.Range(0, Letters.Length), RackOf(frm, 0).Concat(RackOf(frm, 1)).Select(Function(s) CInt(s.Tag)).Concat(bagged).OrderBy(Function(i) i))
+                    Assert.Equal(bagged, Letters.Where(Function(l) l.InBag).Select(Function(l) l.Inx))
+                    Assert.Equal(CStr(bagged.Count), frm.lbl_tile_count.Text)
                     Assert.Equal({"", ""}, {frm.pb_H08.Tag, frm.pb_H09.Tag})
                     Assert.Equal("0000", Box(frm, p, "score").Text)
                     Assert.Equal(p, CurrentPlayer)
+                Finally
+                    restore()
+                End Try
+            End Sub, DialogResult.OK)
+        Assert.StartsWith("Scrabble says:: This action will give the turn back", Assert.Single(dialogs))
+    End Sub
+
+    <Fact>
+    Public Sub UndoInDutchPutsBackTheRacksDutchPicturesWithAnIJ()
+        Dim dialogs = OnUiDialogs(
+            Sub()
+                Dim frm = Game()
+                Dim restore = Keep(frm)
+                Dim stored = Global.My.MySettings.Default
+                Dim language = (stored.LetterVerdeling, stored.Dictionary)
+                Try
+                    stored.LetterVerdeling = "NL" : stored.Dictionary = "Dutch"
+                    Dim first = NewGame()
+                    Dim p = 1 - first
+                    Dim rack = RackOf(frm, p)
+                    Deal(frm, rack, 15, 55, 102, 74, 84) ' E and N; IJ, R and T have Dutch pictures
+                    Press(Box(frm, first, "pass"))
+                    Dim pictures = rack.Select(Function(s) s.Image).ToList()
+
+                    Drop(rack(0), frm.pb_H08)
+                    Drop(rack(1), frm.pb_H09)
+                    Press(Box(frm, p, "play"))
+                    Assert.Equal("EN", WordsOnBoard.Last().Woord)
+                    Press(frm.pb_undo)
+                    Assert.Equal(pictures, rack.Select(Function(s) s.Image))
+                    Assert.Same(Global.My.MyProject.Forms.graphics.NLpb_IJ.Image, rack(2).Image)
+                Finally
+                    stored.LetterVerdeling = language.Item1 : stored.Dictionary = language.Item2
+                    restore()
+                End Try
+            End Sub, DialogResult.OK)
+        Assert.StartsWith("Scrabble says:: This action will give the turn back", Assert.Single(dialogs))
+    End Sub
+
+    <Fact>
+    Public Sub UndoOfAPlayWhoseRefillEmptiedTheBagPutsTheDrawnTileBack()
+        Dim dialogs = OnUiDialogs(
+            Sub()
+                Dim frm = Game()
+                Dim restore = Keep(frm)
+                Try
+                    Dim first = NewGame()
+                    Dim p = 1 - first
+                    Dim rack = RackOf(frm, p)
+                    Deal(frm, rack, 12, 44) ' A and T
+                    For Each b In Bag.Skip(1) ' one tile is left in the bag, the others leave the game
+                        Letters(b.Inx).InBag = False
+                    Next
+                    UpdateBag()
+                    Dim last = Bag.Single().Inx
+                    Press(Box(frm, first, "pass"))
+
+                    Drop(rack(0), frm.pb_H08)
+                    Drop(rack(1), frm.pb_H09)
+                    Press(Box(frm, p, "play"))
+                    Assert.Equal({"0", CStr(last), ""}, {frm.lbl_tile_count.Text, rack(0).Tag, rack(1).Tag})
+                    Press(frm.pb_undo)
+                    Assert.True(Letters(last).InBag)
+                    Assert.Equal({last}, Bag.Select(Function(b) b.Inx))
+                    Assert.Equal("1", frm.lbl_tile_count.Text)
+                    Assert.All(rack, Sub(s) Assert.NotEqual("", s.Tag))
                 Finally
                     restore()
                 End Try
