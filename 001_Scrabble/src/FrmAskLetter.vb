@@ -34,7 +34,9 @@ Public Class FrmAskLetter
     End Sub
 
     Private Sub btn_ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ok.Click
-        Me.Hide()
+        ' Closed as the other dialogs are: under Mono, hiding a dialog shown with ShowDialog leaves
+        ' the main window disabled. The closed dialog keeps the chosen letter for the caller.
+        Me.Close()
     End Sub
 End Class
 End Namespace

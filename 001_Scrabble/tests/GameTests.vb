@@ -73,6 +73,7 @@ Public Class GameTests
                     Drop(rack(0), frm.pb_H08)
                     Drop(rack(1), frm.pb_H09)
                     Assert.Equal("I", Letters(BlankTile1).Letter)
+                    Assert.True(frm.Enabled) ' the game goes on once the dialog is closed
                     Assert.Same(Global.My.MyProject.Forms.graphics.pb_I0.Image, frm.pb_H09.Image)
                     Assert.Equal("pb_H09", BlankTileInField(0))
                     Press(Box(frm, p, "play"))
