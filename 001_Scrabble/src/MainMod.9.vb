@@ -219,10 +219,13 @@ Partial Module MainMod
                     MainFrm.pb_letterbord_1.Image = graphics.pb_letterbord_active.Image
                     MainFrm.lbl_player1.BackColor = Color.FromArgb(9, 107, 110)
                     MainFrm.pb_letterbord_1.SendToBack()
-                    If PlayerSequence.Count = 1 Then
+                    ' A turn that laid no tile (a swap or a pass) leaves Player1Moves Nothing; the
+                    ' move saved before it is kept.
+                    If PlayerSequence.Count = 1 AndAlso Player1Moves IsNot Nothing Then
                         'In single player game the moves of a previous player are deleted after each turn
                         'unless the player swaps or gives back a letter, the former moves would then be lost
                         'therefore we temporarily save the moves, just in case.
+                        ReDim SinglePlayerMoves(Player1Moves.Count - 1)
                         ' In a single-player game this same case runs after every turn, and the
                         ' line below clears Player1Moves. The finished move is kept here first so
                         ' that an undo can still find it.
