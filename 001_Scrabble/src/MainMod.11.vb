@@ -477,6 +477,8 @@ Partial Module MainMod
                 End With
 
         End Select
+        ' A tile that a swap put into the bag is on the restored rack again.
+        TakeOutOfBag(Lijst)
 
     End Sub
 
@@ -487,6 +489,18 @@ Partial Module MainMod
     Private Function NotOnSavedRack(Saved As String, Tag As Object) As Boolean
         Return CStr(Tag) <> "" AndAlso Array.IndexOf(Saved.Split(CChar(",")), CStr(Tag)) = -1
     End Function
+
+    ''' <summary>
+    ''' Takes the tiles of a restored rack, given as its tile numbers, out of the bag: each is no
+    ''' longer InBag, and Bag and its label are rebuilt from the tiles' flags.
+    ''' </summary>
+    Private Sub TakeOutOfBag(Rack() As String)
+        For Each Tag As String In Rack
+            If Tag <> "" Then Init.Letters(CInt(Tag)).InBag = False
+        Next
+        UpdateBag()
+        SetTileCountlabel()
+    End Sub
 
 End Module
 End Namespace

@@ -40,33 +40,35 @@ Partial Module MainMod
             If PlayerSequence.Count = 1 Then
                 SetTileCountlabel()
                 ResetBordjeSinglePlayer()
+                ' The turn begins again with the restored rack, which the next handover saves.
+                Player1Letters = SinglePlayerLetters
             Else
                 RollBackBordjeAndBag()
             End If
             RollBackScore()
+            ' An undone pass no longer counts: only a first pass hands the turn on, so the flag was
+            ' off before it.
+            PlayerSequence(PreviousPlayer).PreviousTurnWasPassed = False
             Dim pb As PictureBox = Nothing
             Dim UndoMoves() As FieldRecord
             ' One player always wraps back to index 0, which clears Player1Moves at each handover.
             ' The single-player undo therefore reads the copy saved in SelectNextPlayer.
             If PlayerSequence.Count = 1 Then
-                ReDim UndoMoves(SinglePlayerMoves.Count - 1)
                 UndoMoves = SinglePlayerMoves
             Else
                 Select Case PreviousPlayer
                     Case 0
-                        ReDim UndoMoves(Player1Moves.Count - 1)
                         UndoMoves = Player1Moves
                     Case 1
-                        ReDim UndoMoves(Player2Moves.Count - 1)
                         UndoMoves = Player2Moves
                     Case 2
-                        ReDim UndoMoves(Player3Moves.Count - 1)
                         UndoMoves = Player3Moves
                     Case 3
-                        ReDim UndoMoves(Player4Moves.Count - 1)
                         UndoMoves = Player4Moves
                 End Select
             End If
+            ' A turn that laid no tile (a pass or a swap) has no squares to clear.
+            If UndoMoves Is Nothing Then UndoMoves = {}
             ' Each record names a board square. Blank names are skipped, and any other name must
             ' match a PictureBox on MainFrm, or pb is Nothing.
             For Each m As FieldRecord In UndoMoves

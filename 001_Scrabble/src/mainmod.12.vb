@@ -80,6 +80,8 @@ Partial Module MainMod
 
         ' Fewer than seven entries here makes woord(6) throw an index error.
         woord = SinglePlayerLetters.Split(CChar(","))
+        ' A tile that a swap put into the bag since is on the rack again.
+        TakeOutOfBag(woord)
 
         MainFrm.pb_player1_letter1.Tag = woord(0)
         If MainFrm.pb_player1_letter1.Tag = "" Then

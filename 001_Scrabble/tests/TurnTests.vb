@@ -2,7 +2,7 @@ Imports Scrabble
 
 ''' <summary>
 ''' A human player's turn in a game of two humans, through the board's, racks' and buttons' own
-''' handlers: play a word, swap tiles, pass, and undo a play.
+''' handlers: play a word, swap tiles, pass, and undo a play, a pass or a swap.
 ''' </summary>
 Public Class TurnTests
 
@@ -127,11 +127,7 @@ Public Class TurnTests
                     Assert.Equal(before, Tags(rack))
                     Assert.All(before, Sub(t) Assert.False(Letters(CInt(t)).InBag))
                     Assert.All(drawn, Sub(t) Assert.True(Letters(CInt(t)).InBag))
-                    ' Every tile is on a rack or in the bag, once; the bag, its label and the tiles agree.
-                    Dim bagged = Bag.Select(Function(b) b.Inx).OrderBy(Function(i) i).ToList()
-                    Assert.Equal(Enumerable.Range(0, Letters.Length), RackOf(frm, 0).Concat(RackOf(frm, 1)).Select(Function(s) CInt(s.Tag)).Concat(bagged).OrderBy(Function(i) i))
-                    Assert.Equal(bagged, Letters.Where(Function(l) l.InBag).Select(Function(l) l.Inx))
-                    Assert.Equal(CStr(bagged.Count), frm.lbl_tile_count.Text)
+                    AssertEveryTileOnARackOrInTheBagOnce(frm)
                     Assert.Equal({"", ""}, {frm.pb_H08.Tag, frm.pb_H09.Tag})
                     Assert.Equal("0000", Box(frm, p, "score").Text)
                     Assert.Equal(p, CurrentPlayer)
@@ -140,6 +136,39 @@ Public Class TurnTests
                 End Try
             End Sub, DialogResult.OK)
         Assert.StartsWith("Scrabble says:: This action will give the turn back", Assert.Single(dialogs))
+    End Sub
+
+    <Fact>
+    Public Sub UndoOfAPassOrASwapGivesTheTurnBackWithTheRackAsItWasAndAPassThenHandsItOn()
+        Dim dialogs = OnUiDialogs(
+            Sub()
+                Dim frm = Game()
+                Dim restore = Keep(frm)
+                Try
+                    Dim p = NewGame()
+                    Dim rack = RackOf(frm, p)
+                    Dim before = Tags(rack)
+                    Press(Box(frm, p, "pass"))
+                    Press(frm.pb_undo)
+                    Assert.Equal(p, CurrentPlayer)
+                    Assert.Equal(before, Tags(rack))
+
+                    Drop(rack(0), frm.pb_swap1)
+                    Drop(rack(1), frm.pb_swap2)
+                    Press(Box(frm, p, "swap"))
+                    Press(frm.pb_undo)
+                    Assert.Equal(p, CurrentPlayer)
+                    Assert.Equal(before, Tags(rack))
+                    AssertEveryTileOnARackOrInTheBagOnce(frm)
+                    ' The undone pass does not count as a first one.
+                    Press(Box(frm, p, "pass"))
+                    Assert.Equal(1 - p, CurrentPlayer)
+                Finally
+                    restore()
+                End Try
+            End Sub, DialogResult.OK)
+        Assert.Equal(2, dialogs.Count)
+        Assert.All(dialogs, Sub(d) Assert.StartsWith("Scrabble says:: This action will give the turn back", d))
     End Sub
 
     <Fact>
@@ -247,14 +276,62 @@ Public Class TurnTests
                     restore()
                 End Try
             End Sub,
-            Sub(f)
-                Dim choose = TryCast(f, ChoosePlayers)
-                If choose Is Nothing Then f.DialogResult = DialogResult.OK : Return ' the undo's confirmation
-                choose.chk_player1.Checked = True
-                choose.cmb_player1.SelectedIndex = choose.cmb_player1.FindStringExact("Human Opponent")
-                choose.btn_ok.PerformClick()
-            End Sub)
+            AddressOf OnePlayerAndOk)
         Assert.Equal(2, dialogs.Count)
         Assert.StartsWith("Scrabble says:: This action will give the turn back", dialogs(1))
+    End Sub
+
+    <Fact>
+    Public Sub OnePlayerUndoRightAfterASwapTakesBackTheLastPlayAndTheTurnBeginsAgainWithThatRack()
+        Dim dialogs = OnUiDialogs(Of Form)(
+            Sub()
+                Dim frm = Game()
+                Dim restore = Keep(frm)
+                Try
+                    Press(frm.pb_new_game)
+                    Dim rack = RackOf(frm, 0)
+                    Deal(frm, rack, 97, 21) ' Q and I
+                    SaveStartPositionStartingPlayer() ' the turn begins with them, as a lone player cannot pass
+                    Dim before = Tags(rack)
+                    Drop(rack(0), frm.pb_H07)
+                    Drop(rack(1), frm.pb_H08)
+                    Press(Box(frm, 0, "play"))
+                    Drop(rack(2), frm.pb_swap1) ' a tile kept from before the play
+                    Press(Box(frm, 0, "swap"))
+                    Press(frm.pb_undo)
+                    Assert.Equal(before, Tags(rack))
+                    AssertEveryTileOnARackOrInTheBagOnce(frm)
+
+                    Drop(rack(0), frm.pb_H07)
+                    Drop(rack(1), frm.pb_H08)
+                    Press(Box(frm, 0, "play"))
+                    Press(frm.pb_undo)
+                    Assert.Equal(before, Tags(rack))
+                    AssertEveryTileOnARackOrInTheBagOnce(frm)
+                Finally
+                    Global.My.MyProject.Forms.ChoosePlayers.chk_player1.Checked = False
+                    restore()
+                End Try
+            End Sub,
+            AddressOf OnePlayerAndOk)
+        Assert.Equal(3, dialogs.Count)
+    End Sub
+
+    ''' <summary>Answers the players' dialog with Player 1 alone, a human, and any other dialog (the undo's confirmation) with OK.</summary>
+    Private Shared Sub OnePlayerAndOk(f As Form)
+        Dim choose = TryCast(f, ChoosePlayers)
+        If choose Is Nothing Then f.DialogResult = DialogResult.OK : Return
+        choose.chk_player1.Checked = True
+        choose.cmb_player1.SelectedIndex = choose.cmb_player1.FindStringExact("Human Opponent")
+        choose.btn_ok.PerformClick()
+    End Sub
+
+    ''' <summary>Every tile is on a player's rack or in the bag, once; the bag, its label and the tiles' flags agree.</summary>
+    Private Shared Sub AssertEveryTileOnARackOrInTheBagOnce(frm As MainFrm)
+        Dim bagged = Bag.Select(Function(b) b.Inx).OrderBy(Function(i) i).ToList()
+        Dim racked = PlayerSequence.SelectMany(Function(p, i) RackOf(frm, i)).Select(Function(s) CInt(s.Tag))
+        Assert.Equal(Enumerable.Range(0, Letters.Length), racked.Concat(bagged).OrderBy(Function(i) i))
+        Assert.Equal(bagged, Letters.Where(Function(l) l.InBag).Select(Function(l) l.Inx))
+        Assert.Equal(CStr(bagged.Count), frm.lbl_tile_count.Text)
     End Sub
 End Class
