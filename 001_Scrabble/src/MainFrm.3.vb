@@ -494,10 +494,10 @@ Partial Public Class MainFrm
     Private Sub pb_player1_letter1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player1_letter1.DragEnter
         Dim FromLetterBord As String
 
-        ' Assumes the drag carries a PictureBox with a parent. This holds for the drags started in
-        ' this form, since each DoDragDrop call passes the dragged box itself. The parent's name
-        ' tells where the tile comes from.
-        FromLetterBord = CType(e.Data.GetData(GetType(PictureBox)), PictureBox).Parent.Name
+        ' The drags started in this form carry a PictureBox with a parent, since each DoDragDrop
+        ' call passes the dragged box itself. The parent's name tells where the tile comes from.
+        ' A drag from another program carries none and gets an empty name, which is refused.
+        FromLetterBord = If(e.Data.GetDataPresent(GetType(PictureBox)), CType(e.Data.GetData(GetType(PictureBox)), PictureBox).Parent.Name, "")
 
         ' Refuse by default, so that any source not matched below, and any drop while the rack's
         ' container is disabled, shows no drop cursor and raises no DragDrop.
@@ -525,7 +525,7 @@ Partial Public Class MainFrm
     Private Sub pb_player1_letter2_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player1_letter2.DragEnter
         Dim FromLetterBord As String
 
-        FromLetterBord = CType(e.Data.GetData(GetType(PictureBox)), PictureBox).Parent.Name
+        FromLetterBord = If(e.Data.GetDataPresent(GetType(PictureBox)), CType(e.Data.GetData(GetType(PictureBox)), PictureBox).Parent.Name, "")
 
         e.Effect = DragDropEffects.None
         If pb_player1_letter2.Parent.Enabled Then
@@ -543,7 +543,7 @@ Partial Public Class MainFrm
     Private Sub pb_player1_letter3_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player1_letter3.DragEnter
         Dim FromLetterBord As String
 
-        FromLetterBord = CType(e.Data.GetData(GetType(PictureBox)), PictureBox).Parent.Name
+        FromLetterBord = If(e.Data.GetDataPresent(GetType(PictureBox)), CType(e.Data.GetData(GetType(PictureBox)), PictureBox).Parent.Name, "")
 
         e.Effect = DragDropEffects.None
         If pb_player1_letter3.Parent.Enabled Then
@@ -561,7 +561,7 @@ Partial Public Class MainFrm
     Private Sub pb_player1_letter4_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player1_letter4.DragEnter
         Dim FromLetterBord As String
 
-        FromLetterBord = CType(e.Data.GetData(GetType(PictureBox)), PictureBox).Parent.Name
+        FromLetterBord = If(e.Data.GetDataPresent(GetType(PictureBox)), CType(e.Data.GetData(GetType(PictureBox)), PictureBox).Parent.Name, "")
 
         e.Effect = DragDropEffects.None
         If pb_player1_letter4.Parent.Enabled Then
@@ -579,7 +579,7 @@ Partial Public Class MainFrm
     Private Sub pb_player1_letter5_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player1_letter5.DragEnter
         Dim FromLetterBord As String
 
-        FromLetterBord = CType(e.Data.GetData(GetType(PictureBox)), PictureBox).Parent.Name
+        FromLetterBord = If(e.Data.GetDataPresent(GetType(PictureBox)), CType(e.Data.GetData(GetType(PictureBox)), PictureBox).Parent.Name, "")
 
         e.Effect = DragDropEffects.None
         If pb_player1_letter5.Parent.Enabled Then
@@ -597,7 +597,7 @@ Partial Public Class MainFrm
     Private Sub pb_player1_letter6_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player1_letter6.DragEnter
         Dim FromLetterBord As String
 
-        FromLetterBord = CType(e.Data.GetData(GetType(PictureBox)), PictureBox).Parent.Name
+        FromLetterBord = If(e.Data.GetDataPresent(GetType(PictureBox)), CType(e.Data.GetData(GetType(PictureBox)), PictureBox).Parent.Name, "")
 
         e.Effect = DragDropEffects.None
         If pb_player1_letter6.Parent.Enabled Then
