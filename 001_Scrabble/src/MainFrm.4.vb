@@ -196,12 +196,12 @@ Partial Public Class MainFrm
     ''' </summary>
     Private Sub pb_player1_letter7_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player1_letter7.DragEnter
 
-        ' Assumes the drag data holds a PictureBox that sits inside a parent control; the origin
-        ' of the tile is read from that parent.
+        ' Assumes a dragged PictureBox sits inside a parent control; the origin of the tile is
+        ' read from that parent. Drag data without a PictureBox leaves the origin empty.
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
         ' The origin is judged by the parent's Name, so renaming the board container or the form
         ' changes which drops are allowed.
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         ' Every path below that does not set Copy leaves this None, so a tile from any other
         ' parent is refused.
@@ -234,9 +234,9 @@ Partial Public Class MainFrm
     ''' </summary>
     Private Sub pb_player2_letter1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player2_letter1.DragEnter
 
-        ' Assumes the dragged data is a PictureBox with a parent.
+        ' Assumes a dragged PictureBox has a parent.
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         e.Effect = DragDropEffects.None ' default to can't drop
 
@@ -262,7 +262,7 @@ Partial Public Class MainFrm
     Private Sub pb_player2_letter2_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player2_letter2.DragEnter
 
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         e.Effect = DragDropEffects.None ' default to can't drop
 
@@ -285,7 +285,7 @@ Partial Public Class MainFrm
     Private Sub pb_player2_letter3_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player2_letter3.DragEnter
 
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         e.Effect = DragDropEffects.None ' default to can't drop
 
@@ -308,7 +308,7 @@ Partial Public Class MainFrm
     Private Sub pb_player2_letter4_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player2_letter4.DragEnter
 
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         e.Effect = DragDropEffects.None ' default to can't drop
 
@@ -331,7 +331,7 @@ Partial Public Class MainFrm
     Private Sub pb_player2_letter5_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player2_letter5.DragEnter
 
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         e.Effect = DragDropEffects.None ' default to can't drop
 
@@ -354,7 +354,7 @@ Partial Public Class MainFrm
     Private Sub pb_player2_letter6_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player2_letter6.DragEnter
 
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         e.Effect = DragDropEffects.None ' default to can't drop
 
@@ -377,7 +377,7 @@ Partial Public Class MainFrm
     Private Sub pb_player2_letter7_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player2_letter7.DragEnter
 
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         e.Effect = DragDropEffects.None ' default to can't drop
 
@@ -401,7 +401,7 @@ Partial Public Class MainFrm
     Private Sub pb_player3_letter1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player3_letter1.DragEnter
 
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         e.Effect = DragDropEffects.None ' default to can't drop
 
@@ -428,7 +428,7 @@ Partial Public Class MainFrm
     Private Sub pb_player3_letter2_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player3_letter2.DragEnter
 
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         e.Effect = DragDropEffects.None ' default to can't drop
 
@@ -451,7 +451,7 @@ Partial Public Class MainFrm
     Private Sub pb_player3_letter3_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player3_letter3.DragEnter
 
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         e.Effect = DragDropEffects.None ' default to can't drop
 
@@ -474,7 +474,7 @@ Partial Public Class MainFrm
     Private Sub pb_player3_letter4_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player3_letter4.DragEnter
 
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         e.Effect = DragDropEffects.None ' default to can't drop
 
@@ -497,7 +497,7 @@ Partial Public Class MainFrm
     Private Sub pb_player3_letter5_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player3_letter5.DragEnter
 
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         e.Effect = DragDropEffects.None ' default to can't drop
 
@@ -520,7 +520,7 @@ Partial Public Class MainFrm
     Private Sub pb_player3_letter6_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player3_letter6.DragEnter
 
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         e.Effect = DragDropEffects.None ' default to can't drop
 
@@ -543,7 +543,7 @@ Partial Public Class MainFrm
     Private Sub pb_player3_letter7_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player3_letter7.DragEnter
 
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         e.Effect = DragDropEffects.None ' default to can't drop
 
@@ -567,7 +567,7 @@ Partial Public Class MainFrm
     Private Sub pb_player4_letter1_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player4_letter1.DragEnter
 
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         e.Effect = DragDropEffects.None ' default to can't drop
 
@@ -594,7 +594,7 @@ Partial Public Class MainFrm
     Private Sub pb_player4_letter2_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player4_letter2.DragEnter
 
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         e.Effect = DragDropEffects.None ' default to can't drop
 
@@ -617,7 +617,7 @@ Partial Public Class MainFrm
     Private Sub pb_player4_letter3_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player4_letter3.DragEnter
 
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         e.Effect = DragDropEffects.None ' default to can't drop
 
@@ -640,7 +640,7 @@ Partial Public Class MainFrm
     Private Sub pb_player4_letter4_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player4_letter4.DragEnter
 
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         e.Effect = DragDropEffects.None ' default to can't drop
 
@@ -663,7 +663,7 @@ Partial Public Class MainFrm
     Private Sub pb_player4_letter5_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player4_letter5.DragEnter
 
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         e.Effect = DragDropEffects.None ' default to can't drop
 
@@ -686,7 +686,7 @@ Partial Public Class MainFrm
     Private Sub pb_player4_letter6_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player4_letter6.DragEnter
 
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         e.Effect = DragDropEffects.None ' default to can't drop
 
@@ -709,7 +709,7 @@ Partial Public Class MainFrm
     Private Sub pb_player4_letter7_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_player4_letter7.DragEnter
 
         Dim picbox As PictureBox = e.Data.GetData(GetType(PictureBox))
-        Dim where As String = picbox.Parent.Name
+        Dim where As String = If(picbox Is Nothing, "", picbox.Parent.Name)
 
         e.Effect = DragDropEffects.None ' default to can't drop
 
