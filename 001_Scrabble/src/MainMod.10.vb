@@ -59,28 +59,28 @@ Partial Module MainMod
             Case 0
                 Player1Moves = Nothing
                 ' Scores are kept as text and turned back with CInt by RollBackScore.
-                Player1Score = "0000"
+                Player1Score = Format(PlayerSequence(CurrentPlayer).Score, "0000")
                 ' The single-player copies are only set for player index 0, which is the only
                 ' player when PlayerSequence has one entry.
-                SinglePlayerScore = "0000"
+                SinglePlayerScore = Format(PlayerSequence(CurrentPlayer).Score, "0000")
                 Player1Bag = Bag
                 ' The seven rack Tags are joined with commas; an empty slot leaves an empty field
                 ' between commas.
                 Player1Letters = MainFrm.pb_player1_letter1.Tag & "," & MainFrm.pb_player1_letter2.Tag & "," & MainFrm.pb_player1_letter3.Tag & "," & MainFrm.pb_player1_letter4.Tag & "," & MainFrm.pb_player1_letter5.Tag & "," & MainFrm.pb_player1_letter6.Tag & "," & MainFrm.pb_player1_letter7.Tag
                 SinglePlayerLetters = Player1Letters
             Case 1
-                Player2Moves = New FieldRecord(0) {}
-                Player2Score = "0000"
+                Player2Moves = Nothing
+                Player2Score = Format(PlayerSequence(CurrentPlayer).Score, "0000")
                 Player2Bag = Bag
                 Player2Letters = MainFrm.pb_player2_letter1.Tag & "," & MainFrm.pb_player2_letter2.Tag & "," & MainFrm.pb_player2_letter3.Tag & "," & MainFrm.pb_player2_letter4.Tag & "," & MainFrm.pb_player2_letter5.Tag & "," & MainFrm.pb_player2_letter6.Tag & "," & MainFrm.pb_player2_letter7.Tag
             Case 2
-                Player3Moves = New FieldRecord(0) {}
-                Player3Score = "0000"
+                Player3Moves = Nothing
+                Player3Score = Format(PlayerSequence(CurrentPlayer).Score, "0000")
                 Player3Bag = Bag
                 Player3Letters = MainFrm.pb_player3_letter1.Tag & "," & MainFrm.pb_player3_letter2.Tag & "," & MainFrm.pb_player3_letter3.Tag & "," & MainFrm.pb_player3_letter4.Tag & "," & MainFrm.pb_player3_letter5.Tag & "," & MainFrm.pb_player3_letter6.Tag & "," & MainFrm.pb_player3_letter7.Tag
             Case 3
-                Player4Moves = New FieldRecord(0) {}
-                Player4Score = "0000"
+                Player4Moves = Nothing
+                Player4Score = Format(PlayerSequence(CurrentPlayer).Score, "0000")
                 Player4Bag = Bag
                 Player4Letters = MainFrm.pb_player4_letter1.Tag & "," & MainFrm.pb_player4_letter2.Tag & "," & MainFrm.pb_player4_letter3.Tag & "," & MainFrm.pb_player4_letter4.Tag & "," & MainFrm.pb_player4_letter5.Tag & "," & MainFrm.pb_player4_letter6.Tag & "," & MainFrm.pb_player4_letter7.Tag
         End Select
