@@ -167,9 +167,9 @@ Partial Module MainMod
 
                 End If
 
-                ' The test order matters. A move directly right of pb puts pb in the free slot and
+                ' The test order matters. A move right of pb puts pb in the free slot and
                 ' pushes the move one slot further.
-                If CInt(Mid(SingleUserMove.CurrentLocation, 5, 2)) = Volgcolumn Then
+                If CInt(Mid(SingleUserMove.CurrentLocation, 5, 2)) >= Volgcolumn Then
 
                     If debugrun Then WriteLog("[AddMissingVerticalLetter] opvolger gevonden - adding " & pb.Name & " in arraynr " & xnr.ToString)
 
@@ -265,14 +265,6 @@ Partial Module MainMod
                 End If
             Else
                 ' Moves outside pb's row pass through to the work array.
-                If usermoverecordWork Is Nothing Then
-                    ReDim usermoverecordWork(0)
-                    usermoverecordWork(0) = SingleUserMove
-                Else
-                    xnr = CInt(usermoverecordWork.Count)
-                    ReDim Preserve usermoverecordWork(CInt(xnr))
-                    usermoverecordWork(xnr) = SingleUserMove
-                End If
                 If debugrun Then WriteLog("[AddMissingVerticalLetter]" & SingleUserMove.letter & " bestaand deel van woord in locatie " & SingleUserMove.CurrentLocation & ", gewoon intact laten ")
 
                 If Asc(Mid(SingleUserMove.CurrentLocation, 4, 1)) <> Column Then
@@ -367,9 +359,9 @@ Partial Module MainMod
 
                 End If
 
-                ' A move in the row directly below pb puts pb in the free slot and pushes the move
+                ' A move in a row below pb puts pb in the free slot and pushes the move
                 ' one slot down.
-                If Asc(Mid(SingleUserMove.CurrentLocation, 4, 1)) = VolgRij Then
+                If Asc(Mid(SingleUserMove.CurrentLocation, 4, 1)) >= VolgRij Then
 
                     If debugrun Then WriteLog("[AddMissingVerticalLetter] opvolger gevonden - adding " & pb.Name & " in arraynr " & xnr.ToString)
 
@@ -462,14 +454,6 @@ Partial Module MainMod
 
             Else
                 ' Moves outside pb's column pass through to the work array.
-                If usermoverecordWork Is Nothing Then
-                    ReDim usermoverecordWork(0)
-                    usermoverecordWork(0) = SingleUserMove
-                Else
-                    xnr = CInt(usermoverecordWork.Count)
-                    ReDim Preserve usermoverecordWork(CInt(xnr))
-                    usermoverecordWork(xnr) = SingleUserMove
-                End If
                 If debugrun Then WriteLog("[AddMissingVerticalLetter]" & SingleUserMove.letter & " bestaand deel van woord in locatie " & SingleUserMove.CurrentLocation & ", gewoon intact laten ")
 
                 If Mid(SingleUserMove.CurrentLocation, 5, 2) <> HuidigRij Then
