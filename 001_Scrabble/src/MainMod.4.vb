@@ -430,7 +430,8 @@ Partial Module MainMod
     ''' </summary>
     Sub DoPlayerLetterFromSwapToLetterBord(sender As Object, e As System.Windows.Forms.MouseEventArgs)
 
-        Dim LetterIndex As Integer = CType(CType(sender, PictureBox).Tag, Integer)
+        Dim LetterIndex As Integer
+        If Not Integer.TryParse(CStr(CType(sender, PictureBox).Tag), LetterIndex) Then LetterIndex = -1
 
         If e.Button = MouseButtons.Left Then
             MouseIsDown = True
