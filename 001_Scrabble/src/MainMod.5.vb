@@ -310,7 +310,7 @@ Partial Module MainMod
                 Next i
 
             Case "U" ' Words goes  UP
-                For i = tmpBeginAsc To tmpBeginAsc Step -1
+                For i = tmpBeginAsc To tmpEndAsc Step -1
                     Pb = TryCast(MainFrm.Controls("pb_" & Chr(i) & Right("0" & BeginRow, 2)), PictureBox)
                     If Not IsNothing(Pb) Then
                         If Pb.Tag <> "" Then
@@ -334,7 +334,7 @@ Partial Module MainMod
                 Next
 
             Case "L" ' Words goes  LEFT
-                For i = BeginRow To BeginRow - 1
+                For i = BeginRow To EndRow Step -1
                     Pb = TryCast(MainFrm.Controls("pb_" & Chr(tmpBeginAsc) & Right("0" & i, 2)), PictureBox)
                     If Not IsNothing(Pb) Then
                         If Pb.Tag <> "" Then
