@@ -89,6 +89,8 @@ Partial Module MainMod
 
                     Log("Player " & PlayerSequence(CurrentPlayer).Name & " exchanged letter " & LetterBeingDragged & " for a blank tile")
                     Exit Sub
+                Else
+                    Exit Sub
                 End If
 
             Else
