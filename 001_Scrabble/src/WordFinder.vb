@@ -66,7 +66,7 @@ Public Class WordFinder
     ''' <summary>
     ''' Appends one result and scores it. The score is the sum of Letters().Waarde over the word.
     ''' Add 50 when the rack held exactly seven letters, the word has at least seven, and every rack
-    ''' letter occurs in the word. Then subtract the blank's letter value. Example: letters worth 4,
+    ''' letter other than the blank occurs in the word. Then subtract the blank's letter value. Example: letters worth 4,
     ''' 1 and 2 give 7; if the blank stood for the 4-point letter the stored value is 3.
     ''' </summary>
     Private Sub AddGevondenWoord(ByRef Woord As String, ByRef DeLettersUnfixed As String, ByRef WildCard As String, ByRef WildCardScoreCorrection As Integer)
@@ -97,7 +97,7 @@ Public Class WordFinder
             ' only when using all letters, check if it is a bingo (1 time all 7 letters from the rack)
             For Wrd = 1 To 7
                 MemLetter = Mid(UCase(DeLettersUnfixed), Wrd, 1)
-                If InStr(Woord, MemLetter) = 0 Then
+                If MemLetter <> " " AndAlso InStr(Woord, MemLetter) = 0 Then
                     IsTrue = False
                 End If
             Next
@@ -159,15 +159,15 @@ Public Class WordFinder
     End Sub
     
     ''' <summary>
-    ''' An empty Tag is turned into "-1" first so the Integer conversion does not fail; -1 means the
+    ''' An empty Tag is read as -1 so the Integer conversion does not fail; -1 means the
     ''' box holds no letter.
     ''' </summary>
     Private Sub DoWordMouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
         Dim Pb As PictureBox = CType(sender, PictureBox)
-        If Pb.Tag = "" Then
-            Pb.Tag = "-1"
+        Dim ImgTag As Integer = -1
+        If Pb.Tag <> "" Then
+            ImgTag = Pb.Tag
         End If
-        Dim ImgTag As Integer = Pb.Tag
         If ImgTag = -1 Then
             LetterBeingDragged = ""
         Else
@@ -255,6 +255,10 @@ Public Class WordFinder
             ' Moving between slots swaps both Image and Tag, using the hidden pb_parkeer as
             ' temporary holder, so no letter is lost.
             If InStr(pb_source.Name, "pb_letter") <> 0 Then
+                If (pb_source.Name = "pb_letter1" OrElse pb_source.Name = "pb_letter9") AndAlso pb_sender.Tag <> "" AndAlso Letters(CInt(pb_sender.Tag)).Letter = " " Then
+                    MeldStatus("No Blank Tile allowed in fixed position")
+                    Exit Sub
+                End If
                 ' swap images and Tags for pictureboxes a possition is change
                 pb_parkeer.Image = pb_sender.Image
                 pb_parkeer.Tag = pb_sender.Tag
@@ -727,6 +731,7 @@ Public Class WordFinder
         Try
             Filn = ""
             muwoord = ""
+            AbortSearch = False
             ' ConcatenateLettersUnfixed clears FixedLetters, so it must run before
             ' ConcatenateLetters, which fills them again from slots 1 and 9. Swapping these two
             ' calls would drop the first and last letter conditions from every search.
@@ -753,8 +758,7 @@ Public Class WordFinder
                     ' The word list is read from the folder of the executable, one word per line;
                     ' lines are trimmed and upper-cased before comparing.
                     Filn = Path.Combine(Path.GetDirectoryName(Application.ExecutablePath), "sowpods.nl.dic")
-                    ' Count raises the length limit by one and adds one extra pass of the letter
-                    ' loop whenever the letters contain IJ.
+                    ' Count raises the length limit by one whenever the letters contain IJ.
                     If InStr(muwoord, "IJ") Then
                         ' If lost letters contains IJ then one IJ is to be added to block, otherwise file.readlines is never started
                         Count = 1
@@ -777,74 +781,77 @@ Public Class WordFinder
                 ' Read line by line, so the whole word list is never loaded at once.
                 Dim Dic As New StreamReader(Filn)
                 Dim Blok As String = ""
-                MeldStatus("Search started, press escape to cancel search.")
-                Me.Cursor = Cursors.AppStarting
-                ' Read a record from the dictionary file
-                Do While Dic.Peek <> -1
-                    Blok = UCase(Trim(Dic.ReadLine()))
-                    ' The flag is set by the Escape handler, which only runs while messages are
-                    ' pumped. Inside this loop that happens through MeldStatus after each found
-                    ' word.
-                    If AbortSearch = True Then
-                        MeldStatus("Search interrupted by the user, total words found: " & MemValue.ToString)
-                        Exit Do
-                    End If
-                    ' Check if length is smaller or equal to the total of letters in the letters block (+ 1 when an IJ is present)
-                    If Blok.Length <= muwoord.Length + Count Then
-                        ' Check if the first letter matches the first fixed letter (if defined)
-                        If FixedLetters(0).Letter = "" OrElse Strings.Left(Blok, 1) = FixedLetters(0).Letter Then
-                            ' Check if the last letter matches the second fixed letter (if defined)
-                            If FixedLetters(1).Letter = "" OrElse Strings.Right(Blok, 1) = FixedLetters(1).Letter Then
-                                ' create copy to start compare, only fill with the first found blanco tile
-                                MemWildCard = WildCardPresent
-                                MemWildCardInfo = ""
-                                MemWildCardLetterValue = 0
-                                MemZoekwoord2 = muwoord
-                                ' Each word letter removes one matching tile from the copy of the
-                                ' pool, so repeated letters need repeated tiles. A letter with no
-                                ' tile left uses the blank once, if there is one. A second such
-                                ' letter rejects the word through Continue Do. Example: pool "CAT
-                                ' " (with blank) accepts CART with the blank as R.
-                                For Inx As Integer = 1 To Blok.Length + Count
-                                    MemLetter = Mid(Blok, Inx, 1)
-                                    If InStr(MemZoekwoord2, MemLetter) > 0 Then
-                                        MemZoekwoord2 = Replace(MemZoekwoord2, MemLetter, "", 1, 1)
-                                    ElseIf InStr(MemZoekwoord2, MemLetter) = 0 And MemWildCard = True Then  ' No letter match found, try to find letter and use MemWildCard to keep track if Blanco is used (value 0)
-                                        MemWildCardInfo = vbTab & " - (Blank Tile = " & MemLetter & ")"
-                                        ' Only the first letter without a tile is charged to the
-                                        ' blank.
-                                        MemWildCard = False
-                                        ' The blank's letter value is passed on so
-                                        ' AddGevondenWoord can take it off the score.
-                                        LetterInx = FindLetterInx(MemLetter)
-                                        MemWildCardLetterValue = Letters(LetterInx).Waarde
+                Try
+                    MeldStatus("Search started, press escape to cancel search.")
+                    Me.Cursor = Cursors.AppStarting
+                    ' Read a record from the dictionary file
+                    Do While Dic.Peek <> -1
+                        Blok = UCase(Trim(Dic.ReadLine()))
+                        ' The flag is set by the Escape handler, which only runs while messages are
+                        ' pumped. Inside this loop that happens through MeldStatus after each found
+                        ' word.
+                        If AbortSearch = True Then
+                            MeldStatus("Search interrupted by the user, total words found: " & MemValue.ToString)
+                            Exit Do
+                        End If
+                        ' Check if length is smaller or equal to the total of letters in the letters block (+ 1 when an IJ is present)
+                        If Blok.Length <= muwoord.Length + Count Then
+                            ' Check if the first letter matches the first fixed letter (if defined)
+                            If FixedLetters(0).Letter = "" OrElse Strings.Left(Blok, FixedLetters(0).Letter.Length) = FixedLetters(0).Letter Then
+                                ' Check if the last letter matches the second fixed letter (if defined)
+                                If FixedLetters(1).Letter = "" OrElse Strings.Right(Blok, FixedLetters(1).Letter.Length) = FixedLetters(1).Letter Then
+                                    ' create copy to start compare, only fill with the first found blanco tile
+                                    MemWildCard = WildCardPresent
+                                    MemWildCardInfo = ""
+                                    MemWildCardLetterValue = 0
+                                    MemZoekwoord2 = muwoord
+                                    ' Each word letter removes one matching tile from the copy of the
+                                    ' pool, so repeated letters need repeated tiles. A letter with no
+                                    ' tile left uses the blank once, if there is one. A second such
+                                    ' letter rejects the word through Continue Do. Example: pool "CAT
+                                    ' " (with blank) accepts CART with the blank as R.
+                                    For Inx As Integer = 1 To Blok.Length
+                                        MemLetter = Mid(Blok, Inx, 1)
+                                        If InStr(MemZoekwoord2, MemLetter) > 0 Then
+                                            MemZoekwoord2 = Replace(MemZoekwoord2, MemLetter, "", 1, 1)
+                                        ElseIf InStr(MemZoekwoord2, MemLetter) = 0 And MemWildCard = True Then  ' No letter match found, try to find letter and use MemWildCard to keep track if Blanco is used (value 0)
+                                            MemWildCardInfo = vbTab & " - (Blank Tile = " & MemLetter & ")"
+                                            ' Only the first letter without a tile is charged to the
+                                            ' blank.
+                                            MemWildCard = False
+                                            ' The blank's letter value is passed on so
+                                            ' AddGevondenWoord can take it off the score.
+                                            LetterInx = FindLetterInx(MemLetter)
+                                            MemWildCardLetterValue = Letters(LetterInx).Waarde
+                                        Else
+                                            ' Leaves the For loop and goes straight to the next
+                                            ' dictionary line, rejecting the word.
+                                            Continue Do
+                                        End If
+                                    Next
+                                    ' If NL and the letters contain IJ then the word should contain IJ too
+                                    If My.Settings.LetterVerdeling = "NL" AndAlso InStr(muwoord, "IJ") <> 0 AndAlso InStr(Blok, "IJ") = 0 Then
+                                        ' Do nothing here
                                     Else
-                                        ' Leaves the For loop and goes straight to the next
-                                        ' dictionary line, rejecting the word.
-                                        Continue Do
+                                        ' Found words are shown at the top while searching for live
+                                        ' feedback. The list is cleared and rebuilt from
+                                        ' GevondenWoorden once the search ends.
+                                        lst_results.Items.Insert(0, Blok)
+                                        lst_results.SelectedIndex = 0
+                                        AddGevondenWoord(Blok, DeLettersUnfixed, MemWildCardInfo, MemWildCardLetterValue)
+                                        ' MemValue counts found words here, not points; the status
+                                        ' texts report it as the word total.
+                                        MemValue = MemValue + 1
+                                        MeldStatus("Searching, sofar found " & MemValue.ToString & " word(s). Press Escape to cancel search.")
                                     End If
-                                Next
-                                ' If NL and the letters contain IJ then the word should contain IJ too
-                                If My.Settings.LetterVerdeling = "NL" AndAlso InStr(muwoord, "IJ") <> 0 AndAlso InStr(Blok, "IJ") = 0 Then
-                                    ' Do nothing here
-                                Else
-                                    ' Found words are shown at the top while searching for live
-                                    ' feedback. The list is cleared and rebuilt from
-                                    ' GevondenWoorden once the search ends.
-                                    lst_results.Items.Insert(0, Blok)
-                                    lst_results.SelectedIndex = 0
-                                    AddGevondenWoord(Blok, DeLettersUnfixed, MemWildCardInfo, MemWildCardLetterValue)
-                                    ' MemValue counts found words here, not points; the status
-                                    ' texts report it as the word total.
-                                    MemValue = MemValue + 1
-                                    MeldStatus("Searching, sofar found " & MemValue.ToString & " word(s). Press Escape to cancel search.")
                                 End If
                             End If
                         End If
-                    End If
-                Loop
-                Dic.Close()
-                Dic.Dispose()
+                    Loop
+                Finally
+                    Dic.Close()
+                    Dic.Dispose()
+                End Try
                 Dic = Nothing
             End If
             Me.Cursor = Cursors.Default
