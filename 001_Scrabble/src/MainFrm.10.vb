@@ -40,9 +40,8 @@ Partial Public Class MainFrm
     ''' </summary>
     Private Sub pb_A01_DragDrop(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.DragEventArgs) Handles pb_A01.DragDrop
         ' GetData(Type) looks up the data format named by the PictureBox type's full name. If the
-        ' drag carries nothing in that format, it returns Nothing and CType passes Nothing on, so
-        ' CurControl can be Nothing when the shared drop logic is called. If that format holds an
-        ' object that is not a PictureBox, CType throws InvalidCastException instead.
+        ' drag carries nothing in that format, it returns Nothing; DoMatrixLetterDragEnter refuses
+        ' such a drag, so no drop arrives here without a PictureBox.
         Dim CurControl As System.Windows.Forms.PictureBox = CType(eventArgs.Data.GetData(GetType(System.Windows.Forms.PictureBox)), System.Windows.Forms.PictureBox)
         ' Neither of the two reads depends on the other, so their order does not matter.
         Dim TargetBox As System.Windows.Forms.PictureBox = CType(eventSender, System.Windows.Forms.PictureBox)

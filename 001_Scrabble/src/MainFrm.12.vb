@@ -14,9 +14,9 @@ Partial Public Class MainFrm
         Dim targetBox As PictureBox
 
         ' GetData returns Nothing when the drag carries no PictureBox, for example when text or a
-        ' file is dropped. Nothing is checked here, so DoMatrixLetterDragDrop must cope with a
-        ' Nothing sourceBox. Assigning the Object result straight to a PictureBox compiles only
-        ' with Option Strict Off.
+        ' file is dragged over the board. DoMatrixLetterDragEnter refuses such a drag, so it never
+        ' drops here. Assigning the Object result straight to a PictureBox compiles only with
+        ' Option Strict Off.
         sourceBox = e.Data.GetData(GetType(PictureBox))
         ' Because the Handles clause binds this method to pb_J08 alone, sender is always pb_J08
         ' here. Reading it from sender rather than naming pb_J08 keeps the body identical to every

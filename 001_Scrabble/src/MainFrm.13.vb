@@ -13,8 +13,7 @@ Partial Public Class MainFrm
 	''' target square to the shared routine.
 	''' </summary>
 	Private Sub pb_O05_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_O05.DragDrop
-		' GetData returns Nothing when the dragged data holds no PictureBox, and pb_From is passed
-		' on unchanged in that case.
+		' A drag whose data holds no PictureBox is refused on DragEnter, so pb_From is always set.
 		Dim pb_From As PictureBox = CType(e.Data.GetData(GetType(PictureBox)), PictureBox)
 		Dim pb_To As PictureBox = CType(sender, PictureBox)
 		DoMatrixLetterDragDrop(sender, e, pb_From, pb_To)

@@ -664,8 +664,9 @@ Partial Public Class MainFrm
     End Sub
 
     Private Sub pb_swap1_DragEnter(sender As Object, e As DragEventArgs) Handles pb_swap1.DragEnter
-        ' Only a swap slot whose Tag is empty accepts a drop. Tag is read late-bound from sender.
-        If sender.tag <> "" Then
+        ' Only a swap slot whose Tag is empty accepts a drop, and only of a tile (a PictureBox).
+        ' Tag is read late-bound from sender.
+        If sender.tag <> "" OrElse Not e.Data.GetDataPresent(GetType(PictureBox)) Then
             e.Effect = DragDropEffects.None
         Else
             ' Copy is the effect that lets the DragDrop event fire. MoveLetterToSwapArea then does

@@ -27,7 +27,7 @@ Partial Public Class MainFrm
     Private Sub pb_swap2_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_swap2.DragEnter
         ' A swap slot whose Tag holds anything refuses the drop. Nothing compares equal to ""
         ' here, so a slot whose Tag was never set accepts it.
-        If sender.tag <> "" Then
+        If sender.tag <> "" OrElse Not e.Data.GetDataPresent(GetType(PictureBox)) Then
             e.Effect = DragDropEffects.None
         Else
             ' DoDragDrop offers only Copy, so Copy is the one effect that lets the drop through;
@@ -63,7 +63,7 @@ Partial Public Class MainFrm
     Private Sub pb_swap3_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_swap3.DragEnter
         ' Same occupied-slot rule as pb_swap2: a set Tag refuses, and an empty or unset Tag
         ' accepts.
-        If sender.tag <> "" Then
+        If sender.tag <> "" OrElse Not e.Data.GetDataPresent(GetType(PictureBox)) Then
             e.Effect = DragDropEffects.None
         Else
             e.Effect = DragDropEffects.Copy
@@ -91,7 +91,7 @@ Partial Public Class MainFrm
 
     Private Sub pb_swap4_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_swap4.DragEnter
         ' Same occupied-slot rule as pb_swap2.
-        If sender.tag <> "" Then
+        If sender.tag <> "" OrElse Not e.Data.GetDataPresent(GetType(PictureBox)) Then
             e.Effect = DragDropEffects.None
         Else
             e.Effect = DragDropEffects.Copy
@@ -119,7 +119,7 @@ Partial Public Class MainFrm
 
     Private Sub pb_swap5_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_swap5.DragEnter
         ' Same occupied-slot rule as pb_swap2.
-        If sender.tag <> "" Then
+        If sender.tag <> "" OrElse Not e.Data.GetDataPresent(GetType(PictureBox)) Then
             e.Effect = DragDropEffects.None
         Else
             e.Effect = DragDropEffects.Copy
@@ -147,7 +147,7 @@ Partial Public Class MainFrm
 
     Private Sub pb_swap6_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_swap6.DragEnter
         ' Same occupied-slot rule as pb_swap2.
-        If sender.tag <> "" Then
+        If sender.tag <> "" OrElse Not e.Data.GetDataPresent(GetType(PictureBox)) Then
             e.Effect = DragDropEffects.None
         Else
             e.Effect = DragDropEffects.Copy
@@ -175,7 +175,7 @@ Partial Public Class MainFrm
 
     Private Sub pb_swap7_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles pb_swap7.DragEnter
         ' Same occupied-slot rule as pb_swap2.
-        If sender.tag <> "" Then
+        If sender.tag <> "" OrElse Not e.Data.GetDataPresent(GetType(PictureBox)) Then
             e.Effect = DragDropEffects.None
         Else
             e.Effect = DragDropEffects.Copy

@@ -4,8 +4,8 @@ Partial Module MainMod
 
     Public Sub DoMatrixLetterDragEnter(ByRef sender As Object, ByRef e As System.Windows.Forms.DragEventArgs, ByVal pb As PictureBox)
         ' While any tile sits in the swap area, the board accepts no drops, so a turn cannot mix
-        ' swapping and playing.
-        If CountLettersInSwapArea() <> 0 Then
+        ' swapping and playing. A drag from another program carries no tile and is refused too.
+        If CountLettersInSwapArea() <> 0 OrElse Not e.Data.GetDataPresent(GetType(PictureBox)) Then
             e.Effect = DragDropEffects.None
         Else
             ' A square holding one of the two blank tiles accepts only a tile whose letter matches

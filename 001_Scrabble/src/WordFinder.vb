@@ -232,7 +232,8 @@ Public Class WordFinder
         MouseIsDown = False
     End Sub
     Private Sub DoWordDragEnter(ByRef sender As Object, ByRef e As DragEventArgs, ByVal pb As PictureBox)
-        e.Effect = DragDropEffects.Copy
+        ' A drag from another program carries no PictureBox and is refused.
+        e.Effect = If(e.Data.GetDataPresent(GetType(PictureBox)), DragDropEffects.Copy, DragDropEffects.None)
     End Sub
     ''' <summary>
     ''' pb_sender is the slot dropped on and pb_source is the box that was dragged.
@@ -608,7 +609,7 @@ Public Class WordFinder
     ''' Any dragged box is accepted here; DragDrop decides what happens.
     ''' </summary>
     Private Sub pb_garbage_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles pb_garbage.DragEnter
-        e.Effect = DragDropEffects.Copy
+        e.Effect = If(e.Data.GetDataPresent(GetType(PictureBox)), DragDropEffects.Copy, DragDropEffects.None)
     End Sub
     Private Sub pb_garbage_DragDrop(ByVal sender As Object, ByVal e As DragEventArgs) Handles pb_garbage.DragDrop
         Dim pb_source As PictureBox = CType(e.Data.GetData(GetType(PictureBox)), PictureBox)
