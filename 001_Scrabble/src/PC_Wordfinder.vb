@@ -1336,24 +1336,24 @@ einde:
                 'enkel de woorden die met de fixed letters beginnen en eindigen selecteren
                 'de fixe  letters bepalen richting in 
                 'als er maar 1 drager is het gewoon zijn (fl invullen)
-                If FixedLetters(0).Letter = "" OrElse Left(woord, 1) = FixedLetters(0).Letter Then
+                If FixedLetters(0).Letter = "" OrElse Left(woord, FixedLetters(0).Letter.Length) = FixedLetters(0).Letter Then
                     ' An empty FixedLetters entry places no constraint. Index 0 pins the first
                     ' letter of the word (directions D and R) and index 1 pins the last (U and L),
                     ' as set per entry in DoComputerTurn.
-                    If FixedLetters(1).Letter = "" OrElse Right(woord, 1) = FixedLetters(1).Letter Then
+                    If FixedLetters(1).Letter = "" OrElse Right(woord, FixedLetters(1).Letter.Length) = FixedLetters(1).Letter Then
                         ' Wildcard state is kept per candidate; WildCardUsed stays "" unless a
                         ' blank fills a letter.
                         WildCardUsable = WildCardPresent
                         WildCardUsed = ""
                         WildCardScoreCorrection = 0
                         'initialiseren
-                        KandidaatLengte = woord.Length + ExtraLengteVoorIJ
+                        KandidaatLengte = woord.Length
 
                         'vul Work met de letters die kunnen worden benut
 
                         Work = DeLetters
 
-                        ' Runs to the word length plus ExtraLengteVoorIJ. Every letter must come
+                        ' Runs to the word length. Every letter must come
                         ' from Work or from the one blank, otherwise Continue Do drops the whole
                         ' candidate.
                         For K As Integer = 1 To KandidaatLengte
@@ -1465,7 +1465,7 @@ einde:
     End Sub
     ''' <summary>
     ''' Appends a candidate with its score: the sum of its letter values, plus 50 when the row holds
-    ''' 7 letters that all occur in a word of at least 7, minus WildCardScoreCorrection. Board
+    ''' 7 letters that all, the blank aside, occur in a word of at least 7, minus WildCardScoreCorrection. Board
     ''' squares do not enter this score.
     ''' </summary>
     Private Sub AddGevondenWoord(ByRef Woord As String, ByRef DeLettersUnfixed As String, ByRef WildCard As String, ByRef WildCardScoreCorrection As Integer, ByRef LetterWasWildCard As Boolean)
@@ -1488,12 +1488,11 @@ einde:
             WoordWaarde = WoordWaarde + Init.Letters(LetterArrayInx).Waarde
         Next
         ' The bonus check only tests that each row letter occurs somewhere in the word, so two
-        ' equal tiles are satisfied by one occurrence. A blank is held as " ", so with a blank in
-        ' the row the bonus also requires a space in the word.
+        ' equal tiles are satisfied by one occurrence. A blank is held as " " and is left out.
         If DeLettersUnfixed.Length = 7 And Woord.Length >= 7 Then
             For TempIx As Integer = 1 To 7
                 HuidigeLetter = Mid$(UCase(DeLettersUnfixed), TempIx, 1)
-                If InStr(Woord, HuidigeLetter) = 0 Then
+                If HuidigeLetter <> " " AndAlso InStr(Woord, HuidigeLetter) = 0 Then
                     GebruikAlleLetters = False
                 End If
             Next
