@@ -85,6 +85,11 @@ Public Module AppHost
         GetType(Control).GetMethod("OnDragDrop", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {New DragEventArgs(New DataObject(source), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)})
     End Sub
 
+    ''' <summary>Raises an event of a control as Windows Forms does, through its On... method, e.g. Raise(box, "OnDragEnter", args).</summary>
+    Public Sub Raise(target As Control, onEvent As String, args As EventArgs)
+        target.GetType().GetMethod(onEvent, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(target, {args})
+    End Sub
+
     ''' <summary>Clicks a picture button: its own Click handler runs.</summary>
     Public Sub Press(button As PictureBox)
         GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(button, {EventArgs.Empty})

@@ -15,6 +15,12 @@ Public Class TurnTests
                 Try
                     Dim p = NewGame()
                     Dim rack = RackOf(frm, p)
+                    ' Text dragged in from another program is refused by a rack slot, a square and a swap slot.
+                    For Each target In {rack(1), frm.pb_H08, frm.pb_swap1}
+                        Dim text As New DragEventArgs(New DataObject(DataFormats.Text, "QI"), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)
+                        Raise(target, "OnDragEnter", text)
+                        Assert.Equal(DragDropEffects.None, text.Effect)
+                    Next
                     Deal(frm, rack, 21, 97) ' I and Q
                     Drop(rack(0), frm.pb_H08)
                     Drop(rack(1), frm.pb_H09)

@@ -56,6 +56,9 @@ Public Class WordListTests
                 Try
                     Drop(wf.pb_Q, wf.pb_letter2)
                     Drop(wf.pb_I, wf.pb_letter3)
+                    ' A press on an empty slot and Escape while no search runs leave the search as it was.
+                    Raise(wf.pb_letter5, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+                    Raise(wf, "OnKeyDown", New KeyEventArgs(Keys.Escape))
                     wf.btn_search.PerformClick()
                     Assert.Equal({"QI(11)"}, wf.lst_results.Items.Cast(Of String)().Select(Function(r) r.Trim()))
 
