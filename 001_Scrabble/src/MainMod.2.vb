@@ -13,7 +13,6 @@ Partial Module MainMod
         ' Holds 0 until one of the scans below sets the first square of the run.
         Dim LaatsteVeld As Integer = Nothing
         Dim LaatsteVeldInString As String = CStr(0)
-        Dim PositieVeinString As String
 
 
         ' The anchor is UserMoves(0), so at least one move must exist. Square names are "pb_" plus
@@ -21,15 +20,14 @@ Partial Module MainMod
         EersteVeld = CInt(Mid(UserMoves(0).CurrentLocation, 5, 2))
 
 
-        PositieVeinString = WoordOrientatie
-        Select Case PositieVeinString
+        Select Case WoordOrientatie
             Case "Horizontaal"
                 'naar links tot een veldje leeg is
                 For x As Integer = EersteVeld To 1 Step -1
 
                     ' Right("0" & x, 2) pads the column to two digits: 7 gives "07" and 12 gives
                     ' "12", so the name matches the control.
-                    pb = TryCast(MainFrm.Controls(Mid(UserMoves(0).CurrentLocation, 1, 4) & CStr(Right("0" & x.ToString, 2))), PictureBox)
+                    pb = TryCast(MainFrm.Controls(Mid(UserMoves(0).CurrentLocation, 1, 4) & Right("0" & x.ToString, 2)), PictureBox)
                     ' An empty Tag marks an empty square. The scan includes the anchor square
                     ' itself, so the run always covers UserMoves(0).
                     If pb.Tag = "" Then
@@ -45,7 +43,7 @@ Partial Module MainMod
 
                 'naar rechts tot een veldje leeg is
                 For x As Integer = EersteVeld To 15
-                    pb = TryCast(MainFrm.Controls(Mid(UserMoves(0).CurrentLocation, 1, 4) & CStr(Right("0" & x.ToString, 2))), PictureBox)
+                    pb = TryCast(MainFrm.Controls(Mid(UserMoves(0).CurrentLocation, 1, 4) & Right("0" & x.ToString, 2)), PictureBox)
                     If pb.Tag = "" Then
                         ' The run ends one column before the first empty square to the right.
                         LaatsteVeldInString = CStr(x - 1)
@@ -62,7 +60,7 @@ Partial Module MainMod
                 ' The range is fixed before any insertion. Each insertion replaces UserMoves, so
                 ' later calls see the letters added earlier.
                 For x As Integer = LaatsteVeld To CInt(LaatsteVeldInString)
-                    pIX = TryCast(MainFrm.Controls(xDeel1 & CStr(Right("0" & x.ToString, 2))), PictureBox)
+                    pIX = TryCast(MainFrm.Controls(xDeel1 & Right("0" & x.ToString, 2)), PictureBox)
                     ' Every square in the run is occupied, so its Tag is a numeric index into
                     ' Letters. Tiles already in the word are skipped, so only board tiles between
                     ' or around the new ones are added.
@@ -78,7 +76,7 @@ Partial Module MainMod
                 ' LaatsteVeldInString therefore hold codes, not row numbers.
                 For x As Integer = EersteVeld To Asc("A") Step -1
 
-                    pb = TryCast(MainFrm.Controls("pb_" & CStr(Chr(x)) & Mid(UserMoves(0).CurrentLocation, 5, 2)), PictureBox)
+                    pb = TryCast(MainFrm.Controls("pb_" & Chr(x) & Mid(UserMoves(0).CurrentLocation, 5, 2)), PictureBox)
                     If pb.Tag = "" Then
                         'veldje zit er onder, aanvang zoekactie
                         LaatsteVeld = x + 1
@@ -89,7 +87,7 @@ Partial Module MainMod
                 Next
 
                 For x As Integer = EersteVeld To Asc("O")
-                    pb = TryCast(MainFrm.Controls("pb_" & CStr(Chr(x)) & Mid(UserMoves(0).CurrentLocation, 5, 2)), PictureBox)
+                    pb = TryCast(MainFrm.Controls("pb_" & Chr(x) & Mid(UserMoves(0).CurrentLocation, 5, 2)), PictureBox)
                     If pb.Tag = "" Then
                         LaatsteVeldInString = CStr(x - 1)
                         Exit For
@@ -104,7 +102,7 @@ Partial Module MainMod
                 For x As Integer = LaatsteVeld To CInt(LaatsteVeldInString)
                     ' Chr turns the code back into the row letter, e.g. 72 gives "pb_H" plus the
                     ' column.
-                    pIX = TryCast(MainFrm.Controls("pb_" & CStr(Chr(x)) & yDeel2), PictureBox)
+                    pIX = TryCast(MainFrm.Controls("pb_" & Chr(x) & yDeel2), PictureBox)
                     If Not AlreadyInWoord(CInt(pIX.Tag)) Then AddMissingVerticalLetter(pIX)
                 Next
         End Select
@@ -139,7 +137,7 @@ Partial Module MainMod
             ' order.
             If Asc(Mid(SingleUserMove.CurrentLocation, 4, 1)) = Column And Toegevoegd Then
                 'nog in juiste lijn na toevoeging, waar blijft met de rest van het woord
-                xnr = CInt(usermoverecordWork.Count)
+                xnr = usermoverecordWork.Count
                 ' Grows by one slot. xnr is the index of the new last element.
                 ReDim Preserve usermoverecordWork(xnr)
 
@@ -159,10 +157,10 @@ Partial Module MainMod
                 ' Grows the work array by one slot for this move, or for pb if it goes first.
                 If usermoverecordWork Is Nothing Then
                     xnr = 0
-                    ReDim usermoverecordWork(CInt(xnr))
+                    ReDim usermoverecordWork(xnr)
 
                 Else
-                    xnr = CInt(usermoverecordWork.Count)  'eventuele eerste letter is nu alvast toegevoegd
+                    xnr = usermoverecordWork.Count  'eventuele eerste letter is nu alvast toegevoegd
                     ReDim Preserve usermoverecordWork(xnr)
 
                 End If
@@ -189,7 +187,7 @@ Partial Module MainMod
 
                     'juiste positie gevonden, originele usermove dient gewoon toegevoegd op de volgende plaats
                     xnr += 1
-                    ReDim Preserve usermoverecordWork(CInt(xnr))
+                    ReDim Preserve usermoverecordWork(xnr)
 
                     If debugrun Then WriteLog("[AddMissingVerticalLetter] opvolger gevonden - vervolgens adding " & SingleUserMove.letter & " op locatie " & SingleUserMove.CurrentLocation & " in arraynr " & xnr.ToString)
 
@@ -216,7 +214,7 @@ Partial Module MainMod
 
                     'juiste positie gevonden, originele usermove dient gewoon toegevoegd op de volgende plaats
                     xnr += 1
-                    ReDim Preserve usermoverecordWork(CInt(xnr))
+                    ReDim Preserve usermoverecordWork(xnr)
 
                     If debugrun Then WriteLog("[AddMissingVerticalLetter] deze zit voor de usermoves - en vervolgens adding " & SingleUserMove.CurrentLocation & " in workarray index " & xnr.ToString)
 
@@ -246,7 +244,7 @@ Partial Module MainMod
                     'aanvang met de laatste letter van het woord
                     usermoverecordWork(xnr) = SingleUserMove
                     xnr += 1
-                    ReDim Preserve usermoverecordWork(CInt(xnr))
+                    ReDim Preserve usermoverecordWork(xnr)
 
                     If debugrun Then WriteLog("[AddMissingVerticalLetter] en vervolgens " & Letters(CInt(pb.Tag)).Letter & " op locatie " & pb.Name)
                     If debugrun Then WriteLog("-------------")
@@ -270,10 +268,10 @@ Partial Module MainMod
                 If Asc(Mid(SingleUserMove.CurrentLocation, 4, 1)) <> Column Then
                     If usermoverecordWork Is Nothing Then
                         xnr = 0
-                        ReDim usermoverecordWork(CInt(xnr))
+                        ReDim usermoverecordWork(xnr)
                     Else
-                        xnr = CInt(usermoverecordWork.Count)
-                        ReDim Preserve usermoverecordWork(CInt(xnr))
+                        xnr = usermoverecordWork.Count
+                        ReDim Preserve usermoverecordWork(xnr)
                     End If
                     If debugrun Then WriteLog("[AddMissingVerticalLetter] deel van bestaand woord toegevoegd " & SingleUserMove.letter & " op locatie " & SingleUserMove.CurrentLocation)
                     usermoverecordWork(xnr) = SingleUserMove
@@ -284,7 +282,7 @@ Partial Module MainMod
         Next
 
         'geheugen wegmaken ivm redim
-        ReDim UserMoves(CInt(usermoverecordWork.Count) - 1)
+        ReDim UserMoves(usermoverecordWork.Count - 1)
 
         'terug toekennen aan usermoves
         UserMoves = usermoverecordWork
@@ -332,7 +330,7 @@ Partial Module MainMod
             ' After insertion, the remaining moves in this column are appended unchanged.
             If Mid(SingleUserMove.CurrentLocation, 5, 2) = HuidigRij And Toegevoegd Then
                 'nog in juiste lijn na toevoeging, waar blijft met de rest van het woord
-                xnr = CInt(usermoverecordWork.Count)
+                xnr = usermoverecordWork.Count
                 ReDim Preserve usermoverecordWork(xnr)
 
                 If debugrun Then WriteLog("[AddMissingVerticalLetter] Toevoeging reeds gedaan, adding to workarray " & SingleUserMove.letter)
@@ -351,10 +349,10 @@ Partial Module MainMod
                 ' Grows the work array by one slot for this move, or for pb if it goes first.
                 If usermoverecordWork Is Nothing Then
                     xnr = 0
-                    ReDim usermoverecordWork(CInt(xnr))
+                    ReDim usermoverecordWork(xnr)
 
                 Else
-                    xnr = CInt(usermoverecordWork.Count)  'eventuele eerste letter is nu alvast toegevoegd
+                    xnr = usermoverecordWork.Count  'eventuele eerste letter is nu alvast toegevoegd
                     ReDim Preserve usermoverecordWork(xnr)
 
                 End If
@@ -377,7 +375,7 @@ Partial Module MainMod
 
                     'juiste positie gevonden, originele usermove dient gewoon toegevoegd op de volgende plaats
                     xnr += 1
-                    ReDim Preserve usermoverecordWork(CInt(xnr))
+                    ReDim Preserve usermoverecordWork(xnr)
 
                     If debugrun Then WriteLog("[AddMissingVerticalLetter] opvolger gevonden - vervolgens adding " & SingleUserMove.letter & " op locatie " & SingleUserMove.CurrentLocation & " in arraynr " & xnr.ToString)
 
@@ -404,7 +402,7 @@ Partial Module MainMod
 
                     'juiste positie gevonden, originele usermove dient gewoon toegevoegd op de volgende plaats
                     xnr += 1
-                    ReDim Preserve usermoverecordWork(CInt(xnr))
+                    ReDim Preserve usermoverecordWork(xnr)
 
                     If debugrun Then WriteLog("[AddMissingVerticalLetter] deze zit voor de usermoves - en vervolgens adding " & SingleUserMove.CurrentLocation & " in workarray index " & xnr.ToString)
 
@@ -432,7 +430,7 @@ Partial Module MainMod
                         'aanvang met de laatste letter van het woord
                         usermoverecordWork(xnr) = SingleUserMove
                         xnr += 1
-                        ReDim Preserve usermoverecordWork(CInt(xnr))
+                        ReDim Preserve usermoverecordWork(xnr)
 
                         If debugrun Then WriteLog("[AddMissingVerticalLetter] en vervolgens " & Letters(CInt(pb.Tag)).Letter & " op locatie " & pb.Name)
 
@@ -459,10 +457,10 @@ Partial Module MainMod
                 If Mid(SingleUserMove.CurrentLocation, 5, 2) <> HuidigRij Then
                     If usermoverecordWork Is Nothing Then
                         xnr = 0
-                        ReDim usermoverecordWork(CInt(xnr))
+                        ReDim usermoverecordWork(xnr)
                     Else
-                        xnr = CInt(usermoverecordWork.Count)
-                        ReDim Preserve usermoverecordWork(CInt(xnr))
+                        xnr = usermoverecordWork.Count
+                        ReDim Preserve usermoverecordWork(xnr)
                     End If
                     If debugrun Then WriteLog("[AddMissingVerticalLetter] deel van bestaand woord toegevoegd " & SingleUserMove.letter & " op locatie " & SingleUserMove.CurrentLocation)
                     usermoverecordWork(xnr) = SingleUserMove
@@ -472,7 +470,7 @@ Partial Module MainMod
         Next
 
         'geheugen wegmaken ivm redim
-        ReDim UserMoves(CInt(usermoverecordWork.Count) - 1)
+        ReDim UserMoves(usermoverecordWork.Count - 1)
 
         'terug toekennen aan usermoves
         UserMoves = usermoverecordWork
@@ -501,13 +499,13 @@ Partial Module MainMod
     Public Sub AddBlankTile(ByRef Naam As String)
 
         ' A slot counts as free when it compares equal to the empty string.
-        If CStr(BlankTileInField(0)) = "" Then
+        If BlankTileInField(0) = "" Then
             BlankTileInField(0) = Naam
             Exit Sub
         End If
 
 
-        If CStr(BlankTileInField(1)) = "" Then
+        If BlankTileInField(1) = "" Then
             BlankTileInField(1) = Naam
             Exit Sub
         End If
@@ -542,7 +540,7 @@ Partial Module MainMod
         Dim x As Integer = 0
 
         For n As Integer = 0 To 1
-            If CStr(BlankTileInField(n)) <> "" Then
+            If BlankTileInField(n) <> "" Then
                 x += 1
             End If
         Next

@@ -96,7 +96,7 @@ Partial Module MainMod
         PicBoxLetter = e.Data.GetData(GetType(System.Windows.Forms.PictureBox))
         PicBoxBord = sender
 
-        ParentName = CType(PicBoxLetter, PictureBox).Parent.Name
+        ParentName = PicBoxLetter.Parent.Name
 
         ' Any drop while the game is not running only offers a new game; the tile never moves.
         If GameStage <> "Running" Then

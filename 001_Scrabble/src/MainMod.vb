@@ -245,7 +245,6 @@ exit_:
         Dim ret As Boolean = True
         Dim NewCel As System.Windows.Forms.PictureBox = Nothing
         Dim RCol As Integer
-        Dim RuimteCol As Integer
         Dim RRow As Integer
         Dim RuimteRow As Integer
 
@@ -316,7 +315,6 @@ exit_:
         Dim ret As Boolean = True
         Dim NewCel As System.Windows.Forms.PictureBox = Nothing
         Dim RCol As Integer
-        Dim RuimteCol As Integer
         Dim RRow As Integer
         Dim RuimteRow As Integer
 

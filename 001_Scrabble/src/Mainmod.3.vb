@@ -435,7 +435,7 @@ Partial Module MainMod
         ' Rnd is in [0,1), so the result is in 0 to Bag.Count-1. For example, Count 100 and Rnd
         ' 0.537 give position 53. Bag must hold at least one tile, since position 0 of an empty
         ' Bag does not exist.
-        Randomvalue = Math.Floor(CInt(Bag.Count) * Rnd())
+        Randomvalue = Math.Floor(Bag.Count * Rnd())
         ' This returns the entry's index into Letters, not its position in Bag.
         tobedrawn = Bag(Randomvalue).Inx
 

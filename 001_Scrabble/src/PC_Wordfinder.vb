@@ -847,7 +847,7 @@ Module PC_Wordfinder
                 ' Walks left along the drop's row, starting one column before rrichting, and stops
                 ' at the first empty cell. Tiles already in the word are skipped, not treated as a
                 ' stop.
-                For qix As Integer = CInt(rrichting - 1) To 1 Step -1
+                For qix As Integer = rrichting - 1 To 1 Step -1
                     If rrichting = 0 Then Exit For
                     testPic = MainFrm.Controls(Left(pb_sender.Name, 4) & Right("0" & qix.ToString, 2))
                     If testPic.Tag = "" Then Exit For
@@ -866,7 +866,7 @@ Module PC_Wordfinder
                 Next
             Case "R" 'controleer naar rechts
                 ' Walks right up to column 15, with the same stop and skip rules.
-                For qix As Integer = CInt(rrichting + 1) To 15
+                For qix As Integer = rrichting + 1 To 15
                     If qix = 16 Then Exit For
                     testPic = MainFrm.Controls(Left(pb_sender.Name, 4) & Right("0" & qix.ToString, 2))
                     If testPic.Tag = "" Then Exit For
@@ -1112,7 +1112,6 @@ einde:
     Private Sub BepaalTargetCells(ByVal Inx As Integer)
         Dim i_name As Integer = Asc(Mid$(Init.Ruimte(Inx).Cel.Name, 4, 1))
         Dim i_num As Integer = CInt(Right$(Init.Ruimte(Inx).Cel.Name, 2))
-        Dim timeweighs As Integer = Init.Ruimte(Inx).Lengte - 1  'verschuiving, even geduld
 
         Select Case Init.Ruimte(Inx).Richting
             ' Cells above the fixed one: for example, Cel pb_H08 with Lengte 4 gives Cel1 pb_E08,

@@ -613,7 +613,6 @@ Public Class WordFinder
     End Sub
     Private Sub pb_garbage_DragDrop(ByVal sender As Object, ByVal e As DragEventArgs) Handles pb_garbage.DragDrop
         Dim pb_source As PictureBox = CType(e.Data.GetData(GetType(PictureBox)), PictureBox)
-        Dim pb_sender As PictureBox = CType(sender, PictureBox)
         ' Only slots are emptied; dropping a letter box on the bin changes nothing.
         If InStr(pb_source.Name, "pb_letter") <> 0 Then
             pb_source.Image = graphics.pb_focuskader2.Image
