@@ -2,7 +2,7 @@ Namespace Scrabble
 Partial Public Class MainFrm
     Inherits System.Windows.Forms.Form
 
-#Region "rawr permissions"
+#Region "DragEnter"
 
     Private Sub pb_H03_DragEnter(sender As System.Object, e As System.Windows.Forms.DragEventArgs) Handles pb_H03.DragEnter
         ' The Handles clause attaches this method to pb_H03 alone, so sender is that PictureBox

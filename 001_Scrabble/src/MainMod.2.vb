@@ -119,9 +119,9 @@ Partial Module MainMod
 
         Dim HuidigColumn As Integer = CInt(Mid(pb.Name, 5, 2))
         Dim Volgcolumn As Integer = HuidigColumn + 1
-        ' Column holds the character code of the row letter, the 4th character of the name. The
+        ' Rij holds the character code of the row letter, the 4th character of the name. The
         ' column number is in HuidigColumn.
-        Dim Column As Integer = Asc(Mid(pb.Name, 4, 1))
+        Dim Rij As Integer = Asc(Mid(pb.Name, 4, 1))
         Dim usermoverecordWork() As UserMovesRecord = Nothing
         Dim xnr As Integer = 0
         Dim idx As Integer = -1
@@ -135,7 +135,7 @@ Partial Module MainMod
 
             ' After pb is inserted, the remaining moves on this row are appended in their original
             ' order.
-            If Asc(Mid(SingleUserMove.CurrentLocation, 4, 1)) = Column And Toegevoegd Then
+            If Asc(Mid(SingleUserMove.CurrentLocation, 4, 1)) = Rij And Toegevoegd Then
                 'nog in juiste lijn na toevoeging, waar blijft met de rest van het woord
                 xnr = usermoverecordWork.Count
                 ' Grows by one slot. xnr is the index of the new last element.
@@ -147,7 +147,7 @@ Partial Module MainMod
                 If debugrun Then WriteLog("-------------")
 
                 'zelf toevoegen is uitgevoerd, rest gewoon achteraan
-            ElseIf Asc(Mid(SingleUserMove.CurrentLocation, 4, 1)) = Column And Toegevoegd = False Then
+            ElseIf Asc(Mid(SingleUserMove.CurrentLocation, 4, 1)) = Rij And Toegevoegd = False Then
                 'nog in juiste lijn, we zoeken naar juiste positie voor toevoeging
 
                 'insert op juiste volgorde van het woord, toevoegen eerste in rij (eerst nagaan)
@@ -265,7 +265,7 @@ Partial Module MainMod
                 ' Moves outside pb's row pass through to the work array.
                 If debugrun Then WriteLog("[AddMissingVerticalLetter]" & SingleUserMove.letter & " bestaand deel van woord in locatie " & SingleUserMove.CurrentLocation & ", gewoon intact laten ")
 
-                If Asc(Mid(SingleUserMove.CurrentLocation, 4, 1)) <> Column Then
+                If Asc(Mid(SingleUserMove.CurrentLocation, 4, 1)) <> Rij Then
                     If usermoverecordWork Is Nothing Then
                         xnr = 0
                         ReDim usermoverecordWork(xnr)
@@ -311,9 +311,9 @@ Partial Module MainMod
     ''' </summary>
     Private Sub AddMissingVerticalLetter(ByRef pb As PictureBox)
 
-        ' HuidigRij is the two-digit column text and is compared as a string. Rij is the code of
+        ' HuidigColumn is the two-digit column text and is compared as a string. Rij is the code of
         ' the row letter.
-        Dim HuidigRij As String = Mid(pb.Name, 5, 2)
+        Dim HuidigColumn As String = Mid(pb.Name, 5, 2)
         Dim Rij As Integer = Asc(Mid(pb.Name, 4, 1))
         Dim VolgRij As Integer = Rij + 1
         Dim usermoverecordWork() As UserMovesRecord = Nothing
@@ -328,7 +328,7 @@ Partial Module MainMod
             If debugrun Then WriteLog("[AddMissingVerticalLetter] usermovinx =" & idx.ToString)
 
             ' After insertion, the remaining moves in this column are appended unchanged.
-            If Mid(SingleUserMove.CurrentLocation, 5, 2) = HuidigRij And Toegevoegd Then
+            If Mid(SingleUserMove.CurrentLocation, 5, 2) = HuidigColumn And Toegevoegd Then
                 'nog in juiste lijn na toevoeging, waar blijft met de rest van het woord
                 xnr = usermoverecordWork.Count
                 ReDim Preserve usermoverecordWork(xnr)
@@ -339,7 +339,7 @@ Partial Module MainMod
                 If debugrun Then WriteLog("-------------")
 
                 'zelf toevoegen is uitgevoerd, rest gewoon achteraan
-            ElseIf Mid(SingleUserMove.CurrentLocation, 5, 2) = HuidigRij And Toegevoegd = False Then
+            ElseIf Mid(SingleUserMove.CurrentLocation, 5, 2) = HuidigColumn And Toegevoegd = False Then
                 'nog in juiste lijn, we zoeken naar juiste positie voor toevoeging
 
                 'insert op juiste volgorde van het woord, toevoegen eerste in rij (eerst nagaan)
@@ -454,7 +454,7 @@ Partial Module MainMod
                 ' Moves outside pb's column pass through to the work array.
                 If debugrun Then WriteLog("[AddMissingVerticalLetter]" & SingleUserMove.letter & " bestaand deel van woord in locatie " & SingleUserMove.CurrentLocation & ", gewoon intact laten ")
 
-                If Mid(SingleUserMove.CurrentLocation, 5, 2) <> HuidigRij Then
+                If Mid(SingleUserMove.CurrentLocation, 5, 2) <> HuidigColumn Then
                     If usermoverecordWork Is Nothing Then
                         xnr = 0
                         ReDim usermoverecordWork(xnr)
