@@ -1,6 +1,0 @@
-Namespace Scrabble
-Partial Public Class MainFrm
-    Inherits System.Windows.Forms.Form
-
-End Class
-End Namespace
