@@ -13,10 +13,10 @@ count() { # adds a runner's counts; one that failed with no failure counted coun
   [ "$rc" -ne 0 ] && [ "${f:-0}" -eq 0 ] && f=1
   passed=$((passed + ${t:-0} - ${f:-0})); failed=$((failed + ${f:-0}))
 }
-out=$(dotnet test --no-build 002_ScrabbleModel/tests/ScrabbleModel.Tests.csproj 2>&1); rc=$?; echo "$out"
+out=$(dotnet test --no-build ScrabbleModel/tests/ScrabbleModel.Tests.csproj 2>&1); rc=$?; echo "$out"
 count "$out" $rc
 runner=$(dirname "$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net452" -name xunit.console.exe)")
-for t in 001_Scrabble/wpftests/bin/Debug/net48/ScrabbleWpf.Tests.dll 001_Scrabble/tests/bin/Debug/net48/App.Tests.dll; do
+for t in Scrabble/wpftests/bin/Debug/net48/ScrabbleWpf.Tests.dll Scrabble/tests/bin/Debug/net48/App.Tests.dll; do
   # The game reads its word lists beside the running program, so the runner runs from the tests' folder.
   cp "$runner"/* "$(dirname "$t")/"
   out=$(timeout 1200 xvfb-run -a -s "-screen 0 1400x1000x24" mono "$(dirname "$t")/xunit.console.exe" "$t" -noappdomain 2>&1); rc=$?; echo "$out"
