@@ -184,7 +184,6 @@ Public Class ChoosePlayers
     ''' are not restored, so players must be ticked again each time.
     ''' </summary>
     Private Sub VulWaardenIn()
-        Dim DictonaryUsed As String = My.Settings.Dictionary
         ' Every combo gets a selection before either branch. A DropDownList with nothing selected
         ' has empty Text, and btn_ok would store that as the player type.
         cmb_player1.SelectedIndex = 0
@@ -193,7 +192,7 @@ Public Class ChoosePlayers
         cmb_player4.SelectedIndex = 0
         ' This is an exact, case-sensitive match on the setting. Any other value leaves computer
         ' opponents allowed.
-        If DictonaryUsed = "Dutch" Then
+        If My.Settings.Dictionary = "Dutch" Then
             txt_warning.Visible = True
             '
             ' At the moment, the Computer cannot handle more than one language

@@ -427,8 +427,6 @@ Partial Module MainMod
 
 
         ''draws a number between 0 and the number of tiles in the bag minus one
-        Dim tobedrawn As Integer
-
         Dim Randomvalue As Integer
         ' Randomize reseeds from the system timer on every draw.
         Randomize()
@@ -437,9 +435,7 @@ Partial Module MainMod
         ' Bag does not exist.
         Randomvalue = Math.Floor(Bag.Count * Rnd())
         ' This returns the entry's index into Letters, not its position in Bag.
-        tobedrawn = Bag(Randomvalue).Inx
-
-        Return tobedrawn
+        Return Bag(Randomvalue).Inx
     End Function
 
     ''' <summary>
@@ -450,8 +446,7 @@ Partial Module MainMod
         Dim BorderLetterList As String = ""
 
         ''''nederlandse border map test
-        Dim selectedvariant As String = My.Settings.LetterVerdeling
-        Select Case selectedvariant
+        Select Case My.Settings.LetterVerdeling
             Case "NL"
                 ' InStr returns 0 when the letter is absent, so >= 1 means it is in the list. "IJ"
                 ' is not a substring of this list, so it needs the separate check below.

@@ -147,8 +147,7 @@ Partial Module MainMod
             End If
             ' Once the swap area is empty, swap makes no sense, so it is turned off and pass is
             ' offered instead.
-            Dim var As Integer = CountLettersInSwapArea()
-            If var <> 0 Then
+            If CountLettersInSwapArea() <> 0 Then
                 ' nop
             Else  ' set pass to enabled
                 Select Case CurrentPlayer
