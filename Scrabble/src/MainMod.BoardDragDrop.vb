@@ -243,18 +243,18 @@ Partial Module MainMod
                     WoordOrientatie = "Verticaal"
                 End If
             End If
-            Dim xx As String
+            Dim EntryOrientatie As String
             If i >= 1 Then
                 ' Each later entry is compared with the first one. A different result sets
                 ' WordOrientationChanged.
                 If Mid(UserMoves(0).CurrentLocation, 4, 1) = Mid(UserMoves(i).CurrentLocation, 4, 1) Then
-                    xx = "Horizontaal"
+                    EntryOrientatie = "Horizontaal"
                 Else
-                    xx = "Verticaal"
+                    EntryOrientatie = "Verticaal"
                 End If
-                If xx <> WoordOrientatie Then
+                If EntryOrientatie <> WoordOrientatie Then
                     WordOrientationChanged = True
-                    WoordOrientatie = xx
+                    WoordOrientatie = EntryOrientatie
                 End If
             End If
 

@@ -977,7 +977,7 @@ Module PC_Wordfinder
         'FindLetterOnPlayersRow
         'ga zoeken naar de letter op het bordje dat voor deze beurt staat 
         'search: Inx is de index van het gevonden woord
-        Dim iteker As PictureBox = Nothing 'eenheidsteker
+        Dim GevondenBox As PictureBox = Nothing
         Dim starchk As Integer
         If DebugRun Then WriteLog("[FindLetterOnPlayersRow] LetterIndex =" & LetterIndex & " zoeken naar letter " & Init.Letters(LetterIndex).Letter)
         If Not pc_letter1.Tag = "" Then
@@ -987,7 +987,7 @@ Module PC_Wordfinder
                 ' Kaartje receives the box Tag, the tile's index into Init.Letters as text, only
                 ' on an exact letter match.
                 Kaartje = pc_letter1.Tag
-                iteker = pc_letter1
+                GevondenBox = pc_letter1
                 GoTo einde
             Else
                 'controleer op sterretjes
@@ -996,7 +996,7 @@ Module PC_Wordfinder
                 ' slots are tested for an exact letter, so a blank in an earlier slot wins over a
                 ' matching tile in a later one. Kaartje is left unchanged in this branch.
                 If Init.Letters(starchk).Waarde = 0 Then
-                    iteker = pc_letter1
+                    GevondenBox = pc_letter1
                     IsWildcard = True
                     GoTo einde
                 End If
@@ -1005,13 +1005,13 @@ Module PC_Wordfinder
         If Not pc_letter2.Tag = "" Then
             If Init.Letters(pc_letter2.Tag).Letter = Init.Letters(LetterIndex).Letter Then
                 Kaartje = pc_letter2.Tag
-                iteker = pc_letter2
+                GevondenBox = pc_letter2
                 GoTo einde
             Else
                 'controleer op sterretjes
                 starchk = CInt(pc_letter2.Tag)
                 If Init.Letters(starchk).Waarde = 0 Then
-                    iteker = pc_letter2
+                    GevondenBox = pc_letter2
                     IsWildcard = True
                     GoTo einde
                 End If
@@ -1020,13 +1020,13 @@ Module PC_Wordfinder
         If Not pc_letter3.Tag = "" Then
             If Init.Letters(pc_letter3.Tag).Letter = Init.Letters(LetterIndex).Letter Then
                 Kaartje = pc_letter3.Tag
-                iteker = pc_letter3
+                GevondenBox = pc_letter3
                 GoTo einde
             Else
                 'controleer op sterretjes
                 starchk = CInt(pc_letter3.Tag)
                 If Init.Letters(starchk).Waarde = 0 Then
-                    iteker = pc_letter3
+                    GevondenBox = pc_letter3
                     IsWildcard = True
                     GoTo einde
                 End If
@@ -1035,13 +1035,13 @@ Module PC_Wordfinder
         If Not pc_letter4.Tag = "" Then
             If Init.Letters(pc_letter4.Tag).Letter = Init.Letters(LetterIndex).Letter Then
                 Kaartje = pc_letter4.Tag
-                iteker = pc_letter4
+                GevondenBox = pc_letter4
                 GoTo einde
             Else
                 'controleer op sterretjes
                 starchk = CInt(pc_letter4.Tag)
                 If Init.Letters(starchk).Waarde = 0 Then
-                    iteker = pc_letter4
+                    GevondenBox = pc_letter4
                     IsWildcard = True
                     GoTo einde
                 End If
@@ -1050,13 +1050,13 @@ Module PC_Wordfinder
         If Not pc_letter5.Tag = "" Then
             If Init.Letters(pc_letter5.Tag).Letter = Init.Letters(LetterIndex).Letter Then
                 Kaartje = pc_letter5.Tag
-                iteker = pc_letter5
+                GevondenBox = pc_letter5
                 GoTo einde
             Else
                 'controleer op sterretjes
                 starchk = CInt(pc_letter5.Tag)
                 If Init.Letters(starchk).Waarde = 0 Then
-                    iteker = pc_letter5
+                    GevondenBox = pc_letter5
                     IsWildcard = True
                     GoTo einde
                 End If
@@ -1065,13 +1065,13 @@ Module PC_Wordfinder
         If Not pc_letter6.Tag = "" Then
             If Init.Letters(pc_letter6.Tag).Letter = Init.Letters(LetterIndex).Letter Then
                 Kaartje = pc_letter6.Tag
-                iteker = pc_letter6
+                GevondenBox = pc_letter6
                 GoTo einde
             Else
                 'controleer op sterretjes
                 starchk = CInt(pc_letter6.Tag)
                 If Init.Letters(starchk).Waarde = 0 Then
-                    iteker = pc_letter6
+                    GevondenBox = pc_letter6
                     IsWildcard = True
                     GoTo einde
                 End If
@@ -1080,13 +1080,13 @@ Module PC_Wordfinder
         If Not pc_letter7.Tag = "" Then
             If Init.Letters(pc_letter7.Tag).Letter = Init.Letters(LetterIndex).Letter Then
                 Kaartje = pc_letter7.Tag
-                iteker = pc_letter7
+                GevondenBox = pc_letter7
                 GoTo einde
             Else
                 'controleer op sterretjes
                 starchk = CInt(pc_letter7.Tag)
                 If Init.Letters(starchk).Waarde = 0 Then
-                    iteker = pc_letter7
+                    GevondenBox = pc_letter7
                     IsWildcard = True
                     GoTo einde
                 End If
@@ -1094,14 +1094,14 @@ Module PC_Wordfinder
         End If
         If DebugRun Then WriteLog("[FindLetterOnPlayersRow] LetterIndex NIET GEVONDEN =" & LetterIndex & " zoeken naar letter " & Chr(LetterIndex))
 einde:
-        If Not IsNothing(iteker) Then
-            If DebugRun Then WriteLog("[FindLetterOnPlayersRow] letter gevonden op bordje " & iteker.Name)
+        If Not IsNothing(GevondenBox) Then
+            If DebugRun Then WriteLog("[FindLetterOnPlayersRow] letter gevonden op bordje " & GevondenBox.Name)
         Else
             If DebugRun Then WriteLog("[FindLetterOnPlayersRow] letter NIET gevonden ")
         End If
         ' Nothing means no slot holds the letter or a blank. TryProlongueWord then tries the next
         ' dictionary word, and MoveAppropiateLetters stops with a message.
-        Return iteker
+        Return GevondenBox
     End Function
     ''' <summary>
     ''' Fills Cel1 to Cel(Lengte - 1) with the free cells next to the fixed cell Cel, in reading
