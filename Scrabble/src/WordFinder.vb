@@ -1053,8 +1053,7 @@ Public Class WordFinder
         reset()
     End Sub
     Private Sub WordFinder_KeyDown(sender As System.Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' 27 is the Escape key code.
-        If e.KeyValue = 27 Then
+        If e.KeyCode = Keys.Escape Then
             ' when pressing Escape sets flag to Abort Search, flag is checked every loop and ends the loop to provide the possibility to cancel from user in a long search.
             AbortSearch = True
         End If
