@@ -84,7 +84,7 @@ Partial Public Class MainFrm
 	''' press of H.
 	''' </summary>
 	Private Sub MainFrm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-		If e.KeyCode = Keys.H Or e.KeyCode = Keys.H Then
+		If e.KeyCode = Keys.H Then
 			Do_H_Hotkey_Keydown()
 		ElseIf e.KeyCode = Keys.F1 Then
 			' ShowDialog blocks this form until the word finder is closed.
@@ -95,7 +95,7 @@ Partial Public Class MainFrm
 	Private Sub MainFrm_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
 		' Releasing H hides the markers again, which keeps them visible only while the key is
 		' down.
-		If e.KeyCode = Keys.H Or e.KeyCode = Keys.H Then
+		If e.KeyCode = Keys.H Then
 			Park_Blanktile_indicators()
 		End If
 	End Sub
