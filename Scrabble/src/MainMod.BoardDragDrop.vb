@@ -58,8 +58,8 @@ Partial Module MainMod
 
             If sender.tag = CStr(BlankTile1) Or sender.tag = CStr(BlankTile2) Then           'je hebt de ruiletter op een letter gedropt die reeds ligt
                 ' The dropped tile matches the letter a blank on this square stands for. The real
-                ' tile takes the blank's square and the blank goes back to the source box, and no
-                ' move is recorded (Exit Sub).
+                ' tile takes the blank's square and the blank goes back to the source box. Matching
+                ' or not, a drop on a blank records no move (Exit Sub).
                 If Letters(sender.tag).Letter = LetterBeingDragged Then
                     ' Read both flags before sender.Tag is changed below, because after that
                     ' Letters(sender.tag) points to the other tile. They are copied onto the real
@@ -88,10 +88,8 @@ Partial Module MainMod
                     Letters(sourceplayertag).PartOfExistingWord = ExReplacedTilePartOfExistingWord
 
                     Log("Player " & PlayerSequence(CurrentPlayer).Name & " exchanged letter " & LetterBeingDragged & " for a blank tile")
-                    Exit Sub
-                Else
-                    Exit Sub
                 End If
+                Exit Sub
 
             Else
 
