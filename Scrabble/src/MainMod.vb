@@ -109,10 +109,9 @@ Partial Module MainMod
         If RCol < Asc("O") Then ' check only up until full board-size
             NewCel = TryCast(MainFrm.Controls("pb_" & Chr(RCol + 1) & Right("0" & RRow.ToString, 2)), PictureBox)
             If Not IsNothing(NewCel) Then
-                ' This checks the cell on the far side of the anchor, opposite to the walk. As
-                ' in AreaIsFree, a Tag of "-1" counts as empty here, and a Nothing Tag compares
-                ' equal to "" and counts as empty.
-                If NewCel.Tag <> "" AndAlso NewCel.Tag <> "-1" Then    'meaning in the direction we're checking(D) there is a tile ; exit merely in that direction then
+                ' This checks the cell on the far side of the anchor, opposite to the walk, by the
+                ' rule of AreaIsFree: a Tag of "-1", "" or Nothing counts as empty.
+                If Not AreaIsFree({NewCel.Name}) Then    'meaning in the direction we're checking(D) there is a tile ; exit merely in that direction then
                     ret = False
                     GoTo exit_
                 End If
@@ -188,7 +187,7 @@ exit_:
             NewCel = TryCast(MainFrm.Controls("pb_" & Chr(RCol - 1) & Right("0" & RRow.ToString, 2)), PictureBox)
             If Not IsNothing(NewCel) Then
                 ' Same check, against the column before the anchor.
-                If NewCel.Tag <> "" AndAlso NewCel.Tag <> "-1" Then    'meaning in the direction we're checking(D) there is a tile ; exit merely in that direction then
+                If Not AreaIsFree({NewCel.Name}) Then    'meaning in the direction we're checking(D) there is a tile ; exit merely in that direction then
                     ret = False
                     GoTo exit_
                 End If
@@ -258,7 +257,7 @@ exit_:
             NewCel = TryCast(MainFrm.Controls("pb_" & Chr(RCol) & Right("0" & (RRow + 1).ToString, 2)), PictureBox)
             If Not IsNothing(NewCel) Then
                 ' Same check, against the row after the anchor.
-                If NewCel.Tag <> "" AndAlso NewCel.Tag <> "-1" Then    'meaning in the direction we're checking(D) there is a tile ; exit merely in that direction then
+                If Not AreaIsFree({NewCel.Name}) Then    'meaning in the direction we're checking(D) there is a tile ; exit merely in that direction then
                     ret = False
                     GoTo exit_
                 End If
@@ -328,7 +327,7 @@ exit_:
         If RRow >= 2 Then ' check only up until full board-size
             NewCel = TryCast(MainFrm.Controls("pb_" & Chr(RCol) & Right("0" & (RRow - 1).ToString, 2)), PictureBox)
             If Not IsNothing(NewCel) Then
-                If NewCel.Tag <> "" AndAlso NewCel.Tag <> "-1" Then    'meaning in the direction we're checking(D) there is a tile ; exit merely in that direction then
+                If Not AreaIsFree({NewCel.Name}) Then    'meaning in the direction we're checking(D) there is a tile ; exit merely in that direction then
                     ret = False
                     GoTo exit_
                 End If
