@@ -609,7 +609,7 @@ Public Class WordFinder
     ''' Any dragged box is accepted here; DragDrop decides what happens.
     ''' </summary>
     Private Sub pb_garbage_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles pb_garbage.DragEnter
-        e.Effect = If(e.Data.GetDataPresent(GetType(PictureBox)), DragDropEffects.Copy, DragDropEffects.None)
+        DoWordDragEnter(sender, e, pb_garbage)
     End Sub
     Private Sub pb_garbage_DragDrop(ByVal sender As Object, ByVal e As DragEventArgs) Handles pb_garbage.DragDrop
         Dim pb_source As PictureBox = CType(e.Data.GetData(GetType(PictureBox)), PictureBox)
