@@ -47,7 +47,6 @@ Module PC_Wordfinder
     Dim DeLettersUnfixed As String = ""
     Dim Inx As Integer = 0
     Dim AantalFixed As Integer = 0
-    Dim KandidaatLengte As Integer = 0
     ''' <summary>
     ''' Set to 1 in DoComputerTurn when the letters contain "IJ"; it widens the length checks in
     ''' FindPossibleWords by one.
@@ -1345,8 +1344,6 @@ einde:
                         WildCardUsable = WildCardPresent
                         WildCardUsed = ""
                         WildCardScoreCorrection = 0
-                        'initialiseren
-                        KandidaatLengte = woord.Length
 
                         'vul Work met de letters die kunnen worden benut
 
@@ -1355,7 +1352,7 @@ einde:
                         ' Runs to the word length. Every letter must come
                         ' from Work or from the one blank, otherwise Continue Do drops the whole
                         ' candidate.
-                        For K As Integer = 1 To KandidaatLengte
+                        For K As Integer = 1 To woord.Length
                             ' Replace with Count 1 removes only the first occurrence, so each
                             ' repeated letter uses up its own tile. For example, Work "AABCDEF"
                             ' checked against "BAA" becomes "AACDEF", then "ACDEF", then "CDEF".
