@@ -82,7 +82,7 @@ Public Module AppHost
     ''' </summary>
     Public Sub Drop(source As PictureBox, target As PictureBox)
         LetterBeingDragged = Letters(CInt(source.Tag)).Letter
-        GetType(Control).GetMethod("OnDragDrop", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(target, {New DragEventArgs(New DataObject(source), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)})
+        Raise(target, "OnDragDrop", New DragEventArgs(New DataObject(source), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
     End Sub
 
     ''' <summary>Raises an event of a control as Windows Forms does, through its On... method, e.g. Raise(box, "OnDragEnter", args).</summary>
@@ -92,7 +92,7 @@ Public Module AppHost
 
     ''' <summary>Clicks a picture button: its own Click handler runs.</summary>
     Public Sub Press(button As PictureBox)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(button, {EventArgs.Empty})
+        Raise(button, "OnClick", EventArgs.Empty)
     End Sub
 
     ''' <summary>
