@@ -3,7 +3,7 @@ Partial Module Init
 
 #Region "Records"
   ''' <summary>
-  ''' InitLetters resizes this to 102 entries, indexes 0 to 101, for the default letter set.
+  ''' InitLetters resizes this to 100 entries, indexes 0 to 99, for the default letter set.
   ''' </summary>
   Public Letters(99) As LettersRecord
 
@@ -424,11 +424,10 @@ Partial Module Init
       InitLettersNL()
       Exit Sub
     End If
-    ' Without Preserve every earlier letter and flag is lost. 102 slots, 0 to 101, are needed
-    ' because P sits at 100 and 101, past the 0 to 99 of the declaration.
-    ReDim Init.Letters(101)
+    ' Without Preserve every earlier letter and flag is lost. 100 slots, 0 to 99.
+    ReDim Init.Letters(99)
     Dim inx As Integer = 0
-    For inx = 0 To 101
+    For inx = 0 To 99
       ' Inx must equal the array position, since board cell Tags store this index and ResetRuimte
       ' looks the tile up as Letters(CInt(Tag)).
       Letters(inx).Inx = inx
@@ -437,7 +436,7 @@ Partial Module Init
       Letters(inx).PartOfExistingWord = False
     Next inx
 
-    ' The ranges below cover every index from 0 to 101 exactly once, so no tile is left without a
+    ' The ranges below cover every index from 0 to 99 exactly once, so no tile is left without a
     ' Letter.
     For inx = 0 To 11 : Letters(inx).Letter = "E" : Letters(inx).Waarde = 1 : Next inx         '12 x
     For inx = 12 To 20 : Letters(inx).Letter = "A" : Letters(inx).Waarde = 1 : Next inx         '9 x
@@ -456,7 +455,7 @@ Partial Module Init
     For inx = 79 To 80 : Letters(inx).Letter = "F" : Letters(inx).Waarde = 4 : Next inx         '2 x
     For inx = 81 To 82 : Letters(inx).Letter = "H" : Letters(inx).Waarde = 4 : Next inx         '2 x
     For inx = 83 To 84 : Letters(inx).Letter = "M" : Letters(inx).Waarde = 3 : Next inx         '2 x
-    For inx = 85 To 86 : Letters(inx).Letter = "F" : Letters(inx).Waarde = 4 : Next inx         '2 x
+    For inx = 85 To 86 : Letters(inx).Letter = "P" : Letters(inx).Waarde = 3 : Next inx         '2 x
     For inx = 87 To 88 : Letters(inx).Letter = "V" : Letters(inx).Waarde = 4 : Next inx         '2 x
     For inx = 89 To 90 : Letters(inx).Letter = "W" : Letters(inx).Waarde = 4 : Next inx         '2 x
     For inx = 91 To 92 : Letters(inx).Letter = "Y" : Letters(inx).Waarde = 4 : Next inx         '2 x
@@ -471,7 +470,6 @@ Partial Module Init
     Letters(97).Letter = "Q" : Letters(97).Waarde = 10                                          '1 x
     Letters(98).Letter = "X" : Letters(98).Waarde = 8                                           '1 x
     Letters(99).Letter = "Z" : Letters(99).Waarde = 10                                          '1 x
-    For inx = 100 To 101 : Letters(inx).Letter = "P" : Letters(inx).Waarde = 3 : Next inx       '2 x
 
   End Sub
 

@@ -118,7 +118,7 @@ Public Class GameTests
                     Assert.Equal("Validate words in the English dictionary", frm.TextBox1.Text)
                     Assert.False(ValidateWord("fiets"))
                     NewGame()
-                    Assert.Equal(102, Letters.Length)
+                    Assert.Equal({100, 2}, {Letters.Length, Letters.Count(Function(l) l.Letter = "F")})
                     Assert.DoesNotContain(Letters, Function(l) l.Letter = "IJ")
                 Finally
                     settingsBack()
