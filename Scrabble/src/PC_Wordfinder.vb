@@ -373,7 +373,8 @@ Module PC_Wordfinder
             targetcel.Tag = Kaartje
             'verplaats de korrekte letter
             MoveFromA2B(pi_teplaatsen, targetcel)
-            MockDragDrop(targetcel, pi_teplaatsen, targetcel, Kaartje, Kaartje)
+            ' A blank from the row stands for the letter that Treffer adds to the word.
+            MockDragDrop(targetcel, pi_teplaatsen, targetcel, Kaartje, Replace(Treffer, WordsOnBoard(hitIX).Woord, "", 1, 1))
 
         End If
     End Function 'verleng een woord op het bord
@@ -968,7 +969,7 @@ Module PC_Wordfinder
     End Sub 'LettersNaarBestewoorden verplaatsen
     ''' <summary>
     ''' Returns the first box of the current player's row, scanned from slot 1 to 7, whose tile has
-    ''' the same letter as Init.Letters(LetterIndex), or a blank met earlier. Returns Nothing when
+    ''' the same letter as Init.Letters(LetterIndex), or else the first blank. Returns Nothing when
     ''' neither is found. IsWildcard is only ever set to True here, so callers reset it before each
     ''' call.
     ''' </summary>
@@ -977,6 +978,7 @@ Module PC_Wordfinder
         'ga zoeken naar de letter op het bordje dat voor deze beurt staat 
         'search: Inx is de index van het gevonden woord
         Dim GevondenBox As PictureBox = Nothing
+        Dim BlankBox As PictureBox = Nothing
         Dim starchk As Integer
         If DebugRun Then WriteLog("[FindLetterOnPlayersRow] LetterIndex =" & LetterIndex & " zoeken naar letter " & Init.Letters(LetterIndex).Letter)
         If Not pc_letter1.Tag = "" Then
@@ -991,13 +993,10 @@ Module PC_Wordfinder
             Else
                 'controleer op sterretjes
                 starchk = CInt(pc_letter1.Tag)
-                ' A tile with Waarde 0 is treated as a blank. It is returned here before the later
-                ' slots are tested for an exact letter, so a blank in an earlier slot wins over a
-                ' matching tile in a later one. Kaartje is left unchanged in this branch.
-                If Init.Letters(starchk).Waarde = 0 Then
-                    GevondenBox = pc_letter1
-                    IsWildcard = True
-                    GoTo einde
+                ' A tile with Waarde 0 is treated as a blank. It is only noted here: a matching
+                ' tile in a later slot still wins over it. Kaartje is left unchanged for a blank.
+                If Init.Letters(starchk).Waarde = 0 AndAlso BlankBox Is Nothing Then
+                    BlankBox = pc_letter1
                 End If
             End If
         End If
@@ -1009,10 +1008,8 @@ Module PC_Wordfinder
             Else
                 'controleer op sterretjes
                 starchk = CInt(pc_letter2.Tag)
-                If Init.Letters(starchk).Waarde = 0 Then
-                    GevondenBox = pc_letter2
-                    IsWildcard = True
-                    GoTo einde
+                If Init.Letters(starchk).Waarde = 0 AndAlso BlankBox Is Nothing Then
+                    BlankBox = pc_letter2
                 End If
             End If
         End If
@@ -1024,10 +1021,8 @@ Module PC_Wordfinder
             Else
                 'controleer op sterretjes
                 starchk = CInt(pc_letter3.Tag)
-                If Init.Letters(starchk).Waarde = 0 Then
-                    GevondenBox = pc_letter3
-                    IsWildcard = True
-                    GoTo einde
+                If Init.Letters(starchk).Waarde = 0 AndAlso BlankBox Is Nothing Then
+                    BlankBox = pc_letter3
                 End If
             End If
         End If
@@ -1039,10 +1034,8 @@ Module PC_Wordfinder
             Else
                 'controleer op sterretjes
                 starchk = CInt(pc_letter4.Tag)
-                If Init.Letters(starchk).Waarde = 0 Then
-                    GevondenBox = pc_letter4
-                    IsWildcard = True
-                    GoTo einde
+                If Init.Letters(starchk).Waarde = 0 AndAlso BlankBox Is Nothing Then
+                    BlankBox = pc_letter4
                 End If
             End If
         End If
@@ -1054,10 +1047,8 @@ Module PC_Wordfinder
             Else
                 'controleer op sterretjes
                 starchk = CInt(pc_letter5.Tag)
-                If Init.Letters(starchk).Waarde = 0 Then
-                    GevondenBox = pc_letter5
-                    IsWildcard = True
-                    GoTo einde
+                If Init.Letters(starchk).Waarde = 0 AndAlso BlankBox Is Nothing Then
+                    BlankBox = pc_letter5
                 End If
             End If
         End If
@@ -1069,10 +1060,8 @@ Module PC_Wordfinder
             Else
                 'controleer op sterretjes
                 starchk = CInt(pc_letter6.Tag)
-                If Init.Letters(starchk).Waarde = 0 Then
-                    GevondenBox = pc_letter6
-                    IsWildcard = True
-                    GoTo einde
+                If Init.Letters(starchk).Waarde = 0 AndAlso BlankBox Is Nothing Then
+                    BlankBox = pc_letter6
                 End If
             End If
         End If
@@ -1084,12 +1073,16 @@ Module PC_Wordfinder
             Else
                 'controleer op sterretjes
                 starchk = CInt(pc_letter7.Tag)
-                If Init.Letters(starchk).Waarde = 0 Then
-                    GevondenBox = pc_letter7
-                    IsWildcard = True
-                    GoTo einde
+                If Init.Letters(starchk).Waarde = 0 AndAlso BlankBox Is Nothing Then
+                    BlankBox = pc_letter7
                 End If
             End If
+        End If
+        ' No slot holds the letter itself, so the first blank met stands in for it.
+        If Not IsNothing(BlankBox) Then
+            GevondenBox = BlankBox
+            IsWildcard = True
+            GoTo einde
         End If
         If DebugRun Then WriteLog("[FindLetterOnPlayersRow] LetterIndex NIET GEVONDEN =" & LetterIndex & " zoeken naar letter " & Chr(LetterIndex))
 einde:
@@ -1365,15 +1358,11 @@ einde:
                                 'zoek bij net blank tile
                                 If InStr(Work, HuidigeLetter) = 0 And WildCardUsable Then
                                     ' A blank covers at most one missing letter per candidate.
-                                    ' Because WildCardPresent is cleared as well, every later
-                                    ' candidate in this search starts with WildCardUsable False at
-                                    ' the reset above. The same holds for the following calls in
-                                    ' this turn, since DoComputerTurn calls
-                                    ' ConcatenateLettersUnfixed only once, before its loop.
+                                    ' WildCardPresent stays set, so every later candidate may use
+                                    ' the blank again from the reset above.
                                     WildCardUsed = vbTab & " - (Blank Tile = " & HuidigeLetter & ")"
                                     LetterWasWildCard = True
                                     WildCardUsable = False
-                                    WildCardPresent = False
                                     'als een BlankTile = deze letter is
                                     'bepaal dan de scorecorrectie
                                     LetterArrayInx = WordFinder.FindLetterInx(HuidigeLetter)
@@ -1535,11 +1524,11 @@ einde:
     End Sub
     ''' <summary>
     ''' Joins the letters of the player's row (pb_letter2 to pb_letter8) in slot order and skips
-    ''' empty slots. A blank is held as " " and sets WildCardPresent; this routine never clears the
-    ''' flag.
+    ''' empty slots. A blank is held as " " and sets WildCardPresent, which is cleared first.
     ''' </summary>
     Private Function ConcatenateLettersUnfixed() As String
         Dim ret As String = ""
+        WildCardPresent = False
         If Not pb_letter2 = "" Then
             If pb_letter2 = " " Then WildCardPresent = True
             ret = ret & pb_letter2 'append()
@@ -1571,53 +1560,54 @@ einde:
         Return ret
     End Function
     ''' <summary>
-    ''' Empties one box of the player's row, the first matched by the checks below. It then sets
-    ''' both wildcard flags again if any box still holds a tile whose letter is " ".
+    ''' Empties one box of the player's row that still holds a blank that has been given its letter,
+    ''' the first matched by the checks below; a blank still " " is kept. It then sets both
+    ''' wildcard flags again if any box still holds a tile whose letter is " ".
     ''' </summary>
     Private Sub RemoveUsedBlankTile()
         If DebugRun Then WriteLog("[RemoveUsedBlankTile]  start")
         WildCardUsable = False
         WildCardPresent = False
-        If pc_letter1.Tag = BlankTile1.ToString Or pc_letter1.Tag = BlankTile2.ToString Then
+        If (pc_letter1.Tag = BlankTile1.ToString Or pc_letter1.Tag = BlankTile2.ToString) AndAlso Init.Letters(pc_letter1.Tag).Letter <> " " Then
             If DebugRun Then WriteLog("[RemoveUsedBlankTile]  removed form tile 1")
             pc_letter1.Image = Nothing : pc_letter1.Tag = ""
-        ElseIf Not pc_letter1.Tag = "" AndAlso Init.Letters(pc_letter1.Tag).Waarde = 0 Then
+        ElseIf Not pc_letter1.Tag = "" AndAlso Init.Letters(pc_letter1.Tag).Waarde = 0 AndAlso Init.Letters(pc_letter1.Tag).Letter <> " " Then
             If DebugRun Then WriteLog("[RemoveUsedBlankTile]  removed form tile 1")
             pc_letter1.Image = Nothing : pc_letter1.Tag = ""
-        ElseIf pc_letter2.Tag = BlankTile1.ToString Or pc_letter1.Tag = BlankTile2.ToString Then
+        ElseIf (pc_letter2.Tag = BlankTile1.ToString Or pc_letter2.Tag = BlankTile2.ToString) AndAlso Init.Letters(pc_letter2.Tag).Letter <> " " Then
             If DebugRun Then WriteLog("[RemoveUsedBlankTile]  removed form tile 2")
             pc_letter2.Image = Nothing : pc_letter2.Tag = ""
-        ElseIf Not pc_letter2.Tag = "" AndAlso Init.Letters(pc_letter2.Tag).Waarde = 0 Then
+        ElseIf Not pc_letter2.Tag = "" AndAlso Init.Letters(pc_letter2.Tag).Waarde = 0 AndAlso Init.Letters(pc_letter2.Tag).Letter <> " " Then
             If DebugRun Then WriteLog("[RemoveUsedBlankTile]  removed form tile 2")
             pc_letter2.Image = Nothing : pc_letter2.Tag = ""
-        ElseIf pc_letter3.Tag = BlankTile1.ToString Or pc_letter1.Tag = BlankTile2.ToString Then
+        ElseIf (pc_letter3.Tag = BlankTile1.ToString Or pc_letter3.Tag = BlankTile2.ToString) AndAlso Init.Letters(pc_letter3.Tag).Letter <> " " Then
             If DebugRun Then WriteLog("[RemoveUsedBlankTile]  removed form tile 3")
             pc_letter3.Image = Nothing : pc_letter3.Tag = ""
-        ElseIf Not pc_letter3.Tag = "" AndAlso Init.Letters(pc_letter3.Tag).Waarde = 0 Then
+        ElseIf Not pc_letter3.Tag = "" AndAlso Init.Letters(pc_letter3.Tag).Waarde = 0 AndAlso Init.Letters(pc_letter3.Tag).Letter <> " " Then
             If DebugRun Then WriteLog("[RemoveUsedBlankTile]  removed form tile 3")
             pc_letter3.Image = Nothing : pc_letter3.Tag = ""
-        ElseIf pc_letter4.Tag = BlankTile1.ToString Or pc_letter1.Tag = BlankTile2.ToString Then
+        ElseIf (pc_letter4.Tag = BlankTile1.ToString Or pc_letter4.Tag = BlankTile2.ToString) AndAlso Init.Letters(pc_letter4.Tag).Letter <> " " Then
             If DebugRun Then WriteLog("[RemoveUsedBlankTile]  removed form tile 4")
             pc_letter4.Image = Nothing : pc_letter4.Tag = ""
-        ElseIf Not pc_letter4.Tag = "" AndAlso Init.Letters(pc_letter4.Tag).Waarde = 0 Then
+        ElseIf Not pc_letter4.Tag = "" AndAlso Init.Letters(pc_letter4.Tag).Waarde = 0 AndAlso Init.Letters(pc_letter4.Tag).Letter <> " " Then
             If DebugRun Then WriteLog("[RemoveUsedBlankTile]  removed form tile 4")
             pc_letter4.Image = Nothing : pc_letter4.Tag = ""
-        ElseIf pc_letter5.Tag = BlankTile1.ToString Or pc_letter1.Tag = BlankTile2.ToString Then
+        ElseIf (pc_letter5.Tag = BlankTile1.ToString Or pc_letter5.Tag = BlankTile2.ToString) AndAlso Init.Letters(pc_letter5.Tag).Letter <> " " Then
             If DebugRun Then WriteLog("[RemoveUsedBlankTile]  removed form tile 5")
             pc_letter5.Image = Nothing : pc_letter5.Tag = ""
-        ElseIf Not pc_letter5.Tag = "" AndAlso Init.Letters(pc_letter5.Tag).Waarde = 0 Then
+        ElseIf Not pc_letter5.Tag = "" AndAlso Init.Letters(pc_letter5.Tag).Waarde = 0 AndAlso Init.Letters(pc_letter5.Tag).Letter <> " " Then
             If DebugRun Then WriteLog("[RemoveUsedBlankTile]  removed form tile 5")
             pc_letter5.Image = Nothing : pc_letter5.Tag = ""
-        ElseIf pc_letter6.Tag = BlankTile1.ToString Or pc_letter1.Tag = BlankTile2.ToString Then
+        ElseIf (pc_letter6.Tag = BlankTile1.ToString Or pc_letter6.Tag = BlankTile2.ToString) AndAlso Init.Letters(pc_letter6.Tag).Letter <> " " Then
             If DebugRun Then WriteLog("[RemoveUsedBlankTile]  removed form tile 6")
             pc_letter6.Image = Nothing : pc_letter6.Tag = ""
-        ElseIf Not pc_letter6.Tag = "" AndAlso Init.Letters(pc_letter6.Tag).Waarde = 0 Then
+        ElseIf Not pc_letter6.Tag = "" AndAlso Init.Letters(pc_letter6.Tag).Waarde = 0 AndAlso Init.Letters(pc_letter6.Tag).Letter <> " " Then
             If DebugRun Then WriteLog("[RemoveUsedBlankTile]  removed form tile 6")
             pc_letter6.Image = Nothing : pc_letter6.Tag = ""
-        ElseIf pc_letter7.Tag = BlankTile1.ToString Or pc_letter1.Tag = BlankTile2.ToString Then
+        ElseIf (pc_letter7.Tag = BlankTile1.ToString Or pc_letter7.Tag = BlankTile2.ToString) AndAlso Init.Letters(pc_letter7.Tag).Letter <> " " Then
             If DebugRun Then WriteLog("[RemoveUsedBlankTile]  removed form tile 7")
             pc_letter7.Image = Nothing : pc_letter7.Tag = ""
-        ElseIf Not pc_letter7.Tag = "" AndAlso Init.Letters(pc_letter7.Tag).Waarde = 0 Then
+        ElseIf Not pc_letter7.Tag = "" AndAlso Init.Letters(pc_letter7.Tag).Waarde = 0 AndAlso Init.Letters(pc_letter7.Tag).Letter <> " " Then
             If DebugRun Then WriteLog("[RemoveUsedBlankTile]  removed form tile 7")
             pc_letter7.Image = Nothing : pc_letter7.Tag = ""
         End If
@@ -1650,7 +1640,7 @@ einde:
     ''' <summary>
     ''' Loads the current player's row: box n becomes pc_letter(n) and its letter goes to
     ''' pb_letter(n+1). The box Tag is the index into Init.Letters as text. An empty Tag marks an
-    ''' empty slot, which leaves pb_letter as "" and pc_letter unchanged.
+    ''' empty slot, which leaves pb_letter as "" and pc_letter on that empty box.
     ''' </summary>
     Private Sub GetLetters()
         Dim startix As Integer = 0
@@ -1667,147 +1657,147 @@ einde:
 
         Select Case Init.CurrentPlayer
             Case 0
+                pc_letter1 = MainFrm.pb_player1_letter1
                 If Not MainFrm.pb_player1_letter1.Tag = "" Then
                     startix = CInt(MainFrm.pb_player1_letter1.Tag)
-                    pc_letter1 = MainFrm.pb_player1_letter1
                     pb_letter2 = Init.Letters(startix).Letter
                 End If
+                pc_letter2 = MainFrm.pb_player1_letter2
                 If Not MainFrm.pb_player1_letter2.Tag = "" Then
                     startix = CInt(MainFrm.pb_player1_letter2.Tag)
-                    pc_letter2 = MainFrm.pb_player1_letter2
                     pb_letter3 = Init.Letters(startix).Letter
                 End If
+                pc_letter3 = MainFrm.pb_player1_letter3
                 If Not MainFrm.pb_player1_letter3.Tag = "" Then
                     startix = CInt(MainFrm.pb_player1_letter3.Tag)
-                    pc_letter3 = MainFrm.pb_player1_letter3
                     pb_letter4 = Init.Letters(startix).Letter
                 End If
+                pc_letter4 = MainFrm.pb_player1_letter4
                 If Not MainFrm.pb_player1_letter4.Tag = "" Then
                     startix = CInt(MainFrm.pb_player1_letter4.Tag)
-                    pc_letter4 = MainFrm.pb_player1_letter4
                     pb_letter5 = Init.Letters(startix).Letter
                 End If
+                pc_letter5 = MainFrm.pb_player1_letter5
                 If Not MainFrm.pb_player1_letter5.Tag = "" Then
                     startix = CInt(MainFrm.pb_player1_letter5.Tag)
-                    pc_letter5 = MainFrm.pb_player1_letter5
                     pb_letter6 = Init.Letters(startix).Letter
                 End If
+                pc_letter6 = MainFrm.pb_player1_letter6
                 If Not MainFrm.pb_player1_letter6.Tag = "" Then
                     startix = CInt(MainFrm.pb_player1_letter6.Tag)
-                    pc_letter6 = MainFrm.pb_player1_letter6
                     pb_letter7 = Init.Letters(startix).Letter
                 End If
+                pc_letter7 = MainFrm.pb_player1_letter7
                 If Not MainFrm.pb_player1_letter7.Tag = "" Then
                     startix = CInt(MainFrm.pb_player1_letter7.Tag)
-                    pc_letter7 = MainFrm.pb_player1_letter7
                     pb_letter8 = Init.Letters(startix).Letter
                 End If
             Case 1
+                pc_letter1 = MainFrm.pb_player2_letter1
                 If Not MainFrm.pb_player2_letter1.Tag = "" Then
                     startix = CInt(MainFrm.pb_player2_letter1.Tag)
-                    pc_letter1 = MainFrm.pb_player2_letter1
                     pb_letter2 = Init.Letters(startix).Letter
                 End If
+                pc_letter2 = MainFrm.pb_player2_letter2
                 If Not MainFrm.pb_player2_letter2.Tag = "" Then
                     startix = CInt(MainFrm.pb_player2_letter2.Tag)
-                    pc_letter2 = MainFrm.pb_player2_letter2
                     pb_letter3 = Init.Letters(startix).Letter
                 End If
+                pc_letter3 = MainFrm.pb_player2_letter3
                 If Not MainFrm.pb_player2_letter3.Tag = "" Then
                     startix = CInt(MainFrm.pb_player2_letter3.Tag)
-                    pc_letter3 = MainFrm.pb_player2_letter3
                     pb_letter4 = Init.Letters(startix).Letter
                 End If
+                pc_letter4 = MainFrm.pb_player2_letter4
                 If Not MainFrm.pb_player2_letter4.Tag = "" Then
                     startix = CInt(MainFrm.pb_player2_letter4.Tag)
-                    pc_letter4 = MainFrm.pb_player2_letter4
                     pb_letter5 = Init.Letters(startix).Letter
                 End If
+                pc_letter5 = MainFrm.pb_player2_letter5
                 If Not MainFrm.pb_player2_letter5.Tag = "" Then
                     startix = CInt(MainFrm.pb_player2_letter5.Tag)
-                    pc_letter5 = MainFrm.pb_player2_letter5
                     pb_letter6 = Init.Letters(startix).Letter
                 End If
+                pc_letter6 = MainFrm.pb_player2_letter6
                 If Not MainFrm.pb_player2_letter6.Tag = "" Then
                     startix = CInt(MainFrm.pb_player2_letter6.Tag)
-                    pc_letter6 = MainFrm.pb_player2_letter6
                     pb_letter7 = Init.Letters(startix).Letter
                 End If
+                pc_letter7 = MainFrm.pb_player2_letter7
                 If Not MainFrm.pb_player2_letter7.Tag = "" Then
                     startix = CInt(MainFrm.pb_player2_letter7.Tag)
-                    pc_letter7 = MainFrm.pb_player2_letter7
                     pb_letter8 = Init.Letters(startix).Letter
                 End If
             Case 2
+                pc_letter1 = MainFrm.pb_player3_letter1
                 If Not MainFrm.pb_player3_letter1.Tag = "" Then
                     startix = CInt(MainFrm.pb_player3_letter1.Tag)
-                    pc_letter1 = MainFrm.pb_player3_letter1
                     pb_letter2 = Init.Letters(startix).Letter
                 End If
+                pc_letter2 = MainFrm.pb_player3_letter2
                 If Not MainFrm.pb_player3_letter2.Tag = "" Then
                     startix = CInt(MainFrm.pb_player3_letter2.Tag)
-                    pc_letter2 = MainFrm.pb_player3_letter2
                     pb_letter3 = Init.Letters(startix).Letter
                 End If
+                pc_letter3 = MainFrm.pb_player3_letter3
                 If Not MainFrm.pb_player3_letter3.Tag = "" Then
                     startix = CInt(MainFrm.pb_player3_letter3.Tag)
-                    pc_letter3 = MainFrm.pb_player3_letter3
                     pb_letter4 = Init.Letters(startix).Letter
                 End If
+                pc_letter4 = MainFrm.pb_player3_letter4
                 If Not MainFrm.pb_player3_letter4.Tag = "" Then
                     startix = CInt(MainFrm.pb_player3_letter4.Tag)
-                    pc_letter4 = MainFrm.pb_player3_letter4
                     pb_letter5 = Init.Letters(startix).Letter
                 End If
+                pc_letter5 = MainFrm.pb_player3_letter5
                 If Not MainFrm.pb_player3_letter5.Tag = "" Then
                     startix = CInt(MainFrm.pb_player3_letter5.Tag)
-                    pc_letter5 = MainFrm.pb_player3_letter5
                     pb_letter6 = Init.Letters(startix).Letter
                 End If
+                pc_letter6 = MainFrm.pb_player3_letter6
                 If Not MainFrm.pb_player3_letter6.Tag = "" Then
                     startix = CInt(MainFrm.pb_player3_letter6.Tag)
-                    pc_letter6 = MainFrm.pb_player3_letter6
                     pb_letter7 = Init.Letters(startix).Letter
                 End If
+                pc_letter7 = MainFrm.pb_player3_letter7
                 If Not MainFrm.pb_player3_letter7.Tag = "" Then
                     startix = CInt(MainFrm.pb_player3_letter7.Tag)
-                    pc_letter7 = MainFrm.pb_player3_letter7
                     pb_letter8 = Init.Letters(startix).Letter
                 End If
             Case 3
+                pc_letter1 = MainFrm.pb_player4_letter1
                 If Not MainFrm.pb_player4_letter1.Tag = "" Then
                     startix = CInt(MainFrm.pb_player4_letter1.Tag)
-                    pc_letter1 = MainFrm.pb_player4_letter1
                     pb_letter2 = Init.Letters(startix).Letter
                 End If
+                pc_letter2 = MainFrm.pb_player4_letter2
                 If Not MainFrm.pb_player4_letter2.Tag = "" Then
                     startix = CInt(MainFrm.pb_player4_letter2.Tag)
-                    pc_letter2 = MainFrm.pb_player4_letter2
                     pb_letter3 = Init.Letters(startix).Letter
                 End If
+                pc_letter3 = MainFrm.pb_player4_letter3
                 If Not MainFrm.pb_player4_letter3.Tag = "" Then
                     startix = CInt(MainFrm.pb_player4_letter3.Tag)
-                    pc_letter3 = MainFrm.pb_player4_letter3
                     pb_letter4 = Init.Letters(startix).Letter
                 End If
+                pc_letter4 = MainFrm.pb_player4_letter4
                 If Not MainFrm.pb_player4_letter4.Tag = "" Then
                     startix = CInt(MainFrm.pb_player4_letter4.Tag)
-                    pc_letter4 = MainFrm.pb_player4_letter4
                     pb_letter5 = Init.Letters(startix).Letter
                 End If
+                pc_letter5 = MainFrm.pb_player4_letter5
                 If Not MainFrm.pb_player4_letter5.Tag = "" Then
                     startix = CInt(MainFrm.pb_player4_letter5.Tag)
-                    pc_letter5 = MainFrm.pb_player4_letter5
                     pb_letter6 = Init.Letters(startix).Letter
                 End If
+                pc_letter6 = MainFrm.pb_player4_letter6
                 If Not MainFrm.pb_player4_letter6.Tag = "" Then
                     startix = CInt(MainFrm.pb_player4_letter6.Tag)
-                    pc_letter6 = MainFrm.pb_player4_letter6
                     pb_letter7 = Init.Letters(startix).Letter
                 End If
+                pc_letter7 = MainFrm.pb_player4_letter7
                 If Not MainFrm.pb_player4_letter7.Tag = "" Then
                     startix = CInt(MainFrm.pb_player4_letter7.Tag)
-                    pc_letter7 = MainFrm.pb_player4_letter7
                     pb_letter8 = Init.Letters(startix).Letter
                 End If
         End Select

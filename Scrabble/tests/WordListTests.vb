@@ -48,6 +48,42 @@ Public Class WordListTests
     End Sub
 
     <Fact>
+    Public Sub ComputerOpponentPlaysABlankOnlyForTheLetterItLacksKeepsItsOtherBlankAndTakesNoOtherRacksTile()
+        Dim dialogs = OnUiDialogs(
+            Sub()
+                Dim frm = Game()
+                Dim restore = Keep(frm)
+                Try
+                    ' Blank, Q, U, I, Z, E, blank: the longest word is QUINZE, one blank standing for
+                    ' the N, and the list holds words before it that a blank does not complete.
+                    If NewGame() = 1 Then Press(Box(frm, 1, "pass"))
+                    Deal(frm, RackOf(frm, 1), 93, 97, 68, 21, 99, 0, 94)
+                    PlayerSequence(1).myTypeOfPlayer = ComputerOpponent
+                    Press(Box(frm, 0, "pass"))
+                    Assert.Equal("QUINZE", WordsOnBoard.Single().Woord)
+                    Assert.Single(RackOf(frm, 1), Function(s) Letters(CInt(s.Tag)).Letter = " ")
+                    restore()
+
+                    ' Now player one is the computer, with Q, U, I, Z, E, a blank and an empty slot,
+                    ' and the other rack holds an N in that slot.
+                    If NewGame() = 0 Then Press(Box(frm, 0, "pass"))
+                    Dim own = RackOf(frm, 0), other = RackOf(frm, 1)
+                    Deal(frm, own, 97, 68, 21, 99, 0, 93)
+                    Deal(frm, {other(6)}, 38)
+                    Letters(CInt(own(6).Tag)).InBag = True : own(6).Tag = "" : UpdateBag()
+                    Dim held = Tags(other)
+                    PlayerSequence(0).myTypeOfPlayer = ComputerOpponent
+                    Press(Box(frm, 1, "pass"))
+                    Assert.Equal("QUINZE", WordsOnBoard.Single().Woord)
+                    Assert.Equal(held, Tags(other))
+                Finally
+                    restore()
+                End Try
+            End Sub)
+        Assert.Empty(dialogs)
+    End Sub
+
+    <Fact>
     Public Sub WordFinderListsTheWordsOfTheGivenLettersAndABlankStandsForAnyLetter()
         Dim dialogs = OnUiDialogs(
             Sub()
